@@ -65,6 +65,32 @@ Partial Class frmWL21A20
 
     End Sub
 
+    ''' <summary>
+    ''' The lists below are read from the configuration INI file, the Ａ or Ｄ section by
+    ''' G_intEditWlType as in ReadSettings. Each key is an entry's name and its value the entry's data.
+    ''' </summary>
+    Private Sub ReadMailCenterList()
+        G_slstCenterList = ReadCfgList(IIf(G_intEditWlType = 7, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION))
+        G_slstCenterNotes = ReadCfgList(GSTR_CENTER_NOTES_SECTION)
+    End Sub
+
+    Private Sub ReadAnswerList()
+        G_slstAnswerList = ReadCfgList(IIf(G_intEditWlType = 7, GSTR_ANSWER_INFO_A_SECTION, GSTR_ANSWER_INFO_D_SECTION))
+        G_slstAnswerNotes = ReadCfgList(IIf(G_intEditWlType = 7, GSTR_ANSWER_NOTES_A_SECTION, GSTR_ANSWER_NOTES_D_SECTION))
+    End Sub
+
+    Private Sub ReadProviderList()
+        M_slstProvider = ReadCfgList(GSTR_CORP_INFO_SECTION)
+        M_slstProvCenter = ReadCfgList(GSTR_TEL_NUMBER_SECTION)
+    End Sub
+
+    ''' <summary>
+    ''' Each key is a number (its last eight digits) that cannot be registered.
+    ''' </summary>
+    Private Sub ReadIngoreList()
+        G_slstIgnoreList = ReadCfgList(GSTR_IGNORE_NUMBER_SECTION)
+    End Sub
+
     Private Sub FrmWL21A20_Activated(eventSender As Object, eventArgs As System.EventArgs) Handles Me.Activated
 
     End Sub

@@ -352,14 +352,14 @@ ErrorHandler:
 		If GetIgnoreErrors Then
 			' This form is hidden while the send screen is shown modally.
 			Visible = False
-			FrmSendData21w.M_IsReadMode = False
-			FrmSendData21w.ShowDialog()
+			FrmSendData21.M_IsReadMode = False
+			FrmSendData21.ShowDialog()
 		Else
 			' The send screen opens only when ChkSetting returns 0.
 			If ChkSetting = 0 Then
 				Visible = False
-				FrmSendData21w.M_IsReadMode = False
-				FrmSendData21w.ShowDialog()
+				FrmSendData21.M_IsReadMode = False
+				FrmSendData21.ShowDialog()
 			End If
 		End If
 		

@@ -11,6 +11,23 @@ Module mdlTransMsg
 	Public G_slstExFreeMes As CStringList
 	Public G_slstExFreeDisp As CStringList
 	
+	' 文字変換テーブルの読み込み (設定ファイルの各行は コード=文字)
+	Public Sub ReadTransCodes()
+		G_slstFreeDisp = ReadCfgList(GSTR_FREE_MESSAGE_SECTION)
+		G_slstFreeMes = ReverseList(G_slstFreeDisp)
+		G_slstExFreeDisp = ReadCfgList(GSTR_EXFREE_MESSAGE_SECTION)
+		G_slstExFreeMes = ReverseList(G_slstExFreeDisp)
+	End Sub
+	
+	' 文字列とオブジェクトを入れ替えたリスト
+	Private Function ReverseList(ByRef slst As CStringList) As CStringList
+		Dim i As Integer
+		ReverseList = New CStringList
+		For i = 0 To slst.Count - 1
+			ReverseList.AddObject(slst.GetObject_Renamed(i), slst.Strings_Renamed(i))
+		Next 
+	End Function
+	
 	' 電話機前に送信するメッセージの作成
 	Public Function StrConvTell(ByRef strPreMsg As String, ByRef intTransMaxLen As Short, ByRef strTransCode As String, ByRef strErrMsg As String, ByRef blnIsPushphone As Boolean) As String
 		On Error GoTo L1

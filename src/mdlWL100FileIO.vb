@@ -34,6 +34,19 @@ Module mdlWL100FileIO
     Public Const TONE_DIAL As Short = 1
     Public Const PULSE_DIAL As Short = 2
 
+    ''' <summary>
+    ''' Values of the settings that mdlComm packs into the EEPROM image: intDialType (akrd51 auto,
+    ''' akrd55 push, akrd65Or60 dial), intOnseiEnd and intSettenType.
+    ''' </summary>
+    Public Enum SETTING_TYPE
+        akrd51 = 0
+        akrd55 = 1
+        akrd65Or60 = 2
+        OnseiNasi = 0
+        OnseiAri = 1
+        HUHUKU_ANALOG = 1
+    End Enum
+
     Public Const MSG_MAX_STRLEN As Short = 16
 
     Public Const TEL_FIO_MAXLEN As Short = 14
@@ -1400,6 +1413,27 @@ Err_Handler:
     Public Function GetCfgFileName() As String
         ' A fixed name in the application folder, independent of the assembly name.
         GetCfgFileName = My.Application.Info.DirectoryPath & "\" & "DEFAULT.CFG"
+    End Function
+
+    '******************************************************************************************************
+    '   機能        ：設定ファイルのセクションをリストにする
+    '
+    '   返値        ：キー名を文字列、その値をオブジェクトとするリスト (ファイルやセクションが無ければ空)
+    '******************************************************************************************************
+    Public Function ReadCfgList(ByVal strSection As String) As CStringList
+        Dim clsIni As New Cls_Ini
+        Dim slst As New CStringList
+        Dim i As Integer
+        Dim strKey As String
+
+        clsIni.Path = GetCfgFileName()
+        clsIni.Read()
+        For i = 0 To clsIni.KeyCount(SectionName:=strSection) - 1
+            strKey = clsIni.GetKey(strSection, i)
+            slst.AddObject(strKey, clsIni.GetValue(strSection, strKey))
+        Next i
+
+        ReadCfgList = slst
     End Function
 
 

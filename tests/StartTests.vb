@@ -1,0 +1,43 @@
+Public Class StartTests
+
+    ' The start as Main does it: the three settings copies set up, the type 7, then the main form.
+    Friend Shared Function StartMainForm() As frmWL21A20
+        udtWL21A20OldCfg.Initialize()
+        udtWL21A20NowCfg.Initialize()
+        udtWL21A20BackCfg.Initialize()
+        G_strEditFileName = ""
+        ReadTransCodes()
+        G_intEditWlType = 7
+        Dim frm As New frmWL21A20()
+        frm.Show()
+        Return frm
+    End Function
+
+    ' A control of the form by its name.
+    Friend Shared Function Ctl(ByVal frm As Form, ByVal name As String) As Object
+        Return frm.Controls.Find(name, True)(0)
+    End Function
+
+    <Fact>
+    Public Sub MainFormShowsItsDefaults()
+        Using frm As frmWL21A20 = StartMainForm()
+            Assert.Equal(241, Ctl(frm, "cmbSMSTeikiJikan").Items.Count)
+            Assert.Equal("なし", Ctl(frm, "cmbSMSTeikiJikan").Items(0))
+            Assert.Equal(240S, Ctl(frm, "cmbSMSTeikiJikan").Items(240))
+            Assert.Equal("0900000000", Ctl(frm, "txtSMSCentorNum").Text)
+            Assert.Equal("05000000000", Ctl(frm, "txtMailCentorNum").Text)
+            Assert.Equal(5, frm.TabControl1.TabCount)
+            Assert.False(UpdateWlCfg())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StepPicturesAreFoundAndFoldersAreNot()
+        Dim dir As String = My.Application.Info.DirectoryPath
+        Assert.True(FileExists(IO.Path.Combine(dir, "Step1.bmp")))
+        Assert.True(FileExists(dir & "\Step1.bmp"))
+        Assert.False(FileExists(dir & "\Step9.bmp"))
+        Assert.False(FileExists(dir))
+    End Sub
+
+End Class
