@@ -9,9 +9,9 @@ Imports System.Text
 '　返り： なし
 '=========================================================================
 ''' <summary>
-''' Wizard form that opens the chosen serial port, waits for the unit to power up, and reads every
-''' setting twice to verify it. The verified values are handed to udtWL21A20NowCfg only when the
-''' form is closed with "閉じる".
+''' Wizard form that opens the chosen serial port, waits for the unit to power up, and then either
+''' reads every setting twice to verify it or, with M_IsReadMode False, writes every setting to the
+''' unit. Read values are handed to udtWL21A20NowCfg only when the form is closed with "閉じる".
 ''' </summary>
 Friend Class FrmSendData21
     Inherits System.Windows.Forms.Form
@@ -92,8 +92,8 @@ Friend Class FrmSendData21
 
 #Region "テストログファイルにデータを書き込む"
     ''' <summary>
-    ''' This runs after both a successful read and a verify error. It appends a timestamp, the
-    ''' header "設定読み込み" and the whole monitor text from TextBox1.
+    ''' This runs after a successful read or write and after a verify error. It appends a timestamp,
+    ''' the header "設定読み込み" or "設定書き込み" and the whole monitor text from TextBox1.
     ''' </summary>
     Private Sub TransLogWrite()
         Dim tmpFile As String
@@ -113,7 +113,7 @@ Friend Class FrmSendData21
         'logTextを取得
         logText = System.IO.File.ReadAllText(tmpFile, sjisEnc)
 
-        System.IO.File.AppendAllText(tmpFile, dtNow.ToString + vbCrLf + "設定読み込み" + vbCrLf, sjisEnc)
+        System.IO.File.AppendAllText(tmpFile, dtNow.ToString + vbCrLf + VB.IIf(M_IsReadMode, "設定読み込み", "設定書き込み") + vbCrLf, sjisEnc)
 
         'logTextを取得
         logText = System.IO.File.ReadAllText(tmpFile, sjisEnc)
@@ -334,9 +334,12 @@ Friend Class FrmSendData21
         ' The main window is made visible again whichever button closed this form.
         frmWL21A20.Visible = True
 
-        ' "閉じる" is set only in Step3, after every item and the EEPROM have passed the double read.
-        ' Any other close leaves the main configuration untouched.
-        If cmdCancel.Text = "閉じる" Then
+        ' "閉じる" is set only in Step3, after every item and the EEPROM have passed the double read,
+        ' or have been written. Any other close leaves the main configuration untouched, and so does
+        ' a write.
+        If cmdCancel.Text = "閉じる" And Not M_IsReadMode Then
+            frmWL21A20.DataWrited()
+        ElseIf cmdCancel.Text = "閉じる" Then
             'キャンセルボタンの文字が「閉じる」のとき
             '一時設定用変数の値（and 予約語）を実設定用構造体に格納する
             udtWL21A20NowCfg.strSyozaiti = tmpSyozaiti
@@ -507,7 +510,8 @@ labErr:
         lblStepMsg.Text = strMsg
 
         imgPctView.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Step3.bmp")
-        ' This caption is the signal FormClosing uses to copy the read settings back.
+        ' This caption is the signal FormClosing uses to copy the read settings back, or after a
+        ' write to tell the main window.
         cmdCancel.Text = "閉じる"
         cmdNext.Visible = False
 
@@ -706,6 +710,76 @@ labErr:
 
     End Sub
 
+    ' 書き込む項目 (msFlg) の順と、各項目の書き込み後の進捗
+    Private ReadOnly WRITE_ITEMS() As String = {"BA", "H1", "H2", "I1", "I2", "I3", "I4", "I5", "I6", "I7", "I8", "TD", "TK"}
+    Private ReadOnly WRITE_PROGRESS() As Integer = {10, 15, 20, 25, 30, 35, 40, 45, 50, 55, 60, 70, 90}
+
+    ''' <summary>
+    ''' Sends "WO" followed by the code in msFlg, the mirror of MessReadStart. The item's text goes
+    ''' into wBuf as kuten digits framed as the read reply: wBuf(0) is the number of digit bytes, and
+    ''' wCnt the last index. Jusin's "WMS" branch sends wBuf on the unit's first "OK".
+    ''' </summary>
+    Private Sub MessWriteStart()
+        Dim strName As String
+        Dim strText As String
+        Dim strKuten As String = ""
+
+        Select Case msFlg
+            Case "BA"
+                strName = "所在地情報"
+                strText = udtWL21A20NowCfg.strSyozaiti
+            Case "H1"
+                strName = "警報発生ヘッダー"
+                strText = udtWL21A20NowCfg.strKeihouOnHd
+            Case "H2"
+                strName = "警報解除ヘッダー"
+                strText = udtWL21A20NowCfg.strKeihouOffHd
+            Case "TD"
+                strName = "停電・復電"
+                strText = udtWL21A20NowCfg.strSettenInputMsg(9)
+            Case "TK"
+                strName = "定期通報"
+                strText = udtWL21A20NowCfg.strSettenInputMsg(10)
+            Case Else   ' I1 - I8
+                strName = "入力" & Mid(msFlg, 2)
+                strText = udtWL21A20NowCfg.strSettenInputMsg(CInt(Mid(msFlg, 2)))
+        End Select
+
+        ChgMojiToKuten(strText, strKuten)
+        Dim bytKuten() As Byte = Encoding.ASCII.GetBytes(strKuten)
+        wBuf(0) = CByte(bytKuten.Length)
+        bytKuten.CopyTo(wBuf, 1)
+        wCnt = CByte(bytKuten.Length)
+
+        ' SorB 0 makes the handler read the unit's "OK" lines. trFlg is set before the command so
+        ' that Jusin sees the first reply.
+        SorB = 0
+        trStep = 0
+        SerialPort1.DiscardInBuffer()
+        SerialPort1.DiscardOutBuffer()
+        TextBox1.Text &= strName & "書き込み" & vbCrLf
+        TextBox1.Text &= "->" & vbCrLf & "WO" & msFlg & vbCrLf & "<-" & vbCrLf
+        trFlg = "WMS"
+        SerialPort1.WriteLine("WO" & msFlg)
+    End Sub
+
+    ''' <summary>
+    ''' Sends "WI" and the EEPROM image that IntSettoEEP builds, tmpEEPWD(0 to G_EEP_MAX_NUM) with the
+    ''' count in [0], the mirror of EepReadStart. Jusin's "WEP" branch takes the unit's two "OK"s.
+    ''' </summary>
+    Private Sub EepWriteStart()
+        IntSettoEEP()
+        SorB = 0
+        trStep = 0
+        SerialPort1.DiscardInBuffer()
+        SerialPort1.DiscardOutBuffer()
+        TextBox1.Text &= "内蔵EEPROM書き込み" & vbCrLf
+        TextBox1.Text &= "->" & vbCrLf & "WI" & vbCrLf & "<-" & vbCrLf
+        trFlg = "WEP"
+        SerialPort1.WriteLine("WI")
+        SerialPort1.Write(tmpEEPWD, 0, G_EEP_MAX_NUM + 1)
+    End Sub
+
     ''' <summary>
     ''' Receive-side half of the state machine, keyed by trFlg. It only acts at two points: the
     ''' power-up model code ("PUP") and the one-byte length that precedes each read reply
@@ -744,7 +818,8 @@ labErr:
                         SerialPort1.Write(wBuf, 0, wCnt + 1)
                         trStep = trStep + 1
                     ElseIf trStep = 1 Then
-                        trFlg = ""
+                        ' trStep 2 tells Timer1_Tick that the unit has taken the item.
+                        trStep = trStep + 1
                         TextBox1.Invoke(d, vbCrLf & strDataReceived & vbCrLf)
                     End If
                 End If
@@ -780,7 +855,7 @@ labErr:
                         TextBox1.Invoke(d, "データ送信～OK待ち" & vbCrLf & "<-")
                         trStep = trStep + 1
                     ElseIf trStep = 1 Then
-                        trFlg = ""
+                        trStep = trStep + 1
                         TextBox1.Invoke(d, vbCrLf & strDataReceived & vbCrLf)
                     End If
                 End If
@@ -792,7 +867,8 @@ labErr:
     ''' UI-thread half of the state machine, polled every 100 to 300 ms. Per trFlg, trStep 0 sends a
     ''' command, trStep 1 waits for Jusin to take the length byte, and trStep 2 reads the body.
     ''' Items are read in the order BA, H1, H2, I1 to I8, TD, TK, then the EEPROM. Each is read
-    ''' twice, and a mismatch on the second read switches to "ERR".
+    ''' twice, and a mismatch on the second read switches to "ERR". A write sends the same items once
+    ''' each in the same order ("WMS"), then the EEPROM ("WEP").
     ''' </summary>
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
 
@@ -801,8 +877,8 @@ labErr:
             Case "VR0"
                 If trStep = 0 Then
                     Timer1.Stop()
-                    lblStepMsg.Text = "読み込み中です。"
-                    ViewBottomMsg("読み込みスタート", ColorTranslator.ToOle(Color.Blue))
+                    lblStepMsg.Text = VB.IIf(M_IsReadMode, "読み込み中です。", "書き込み中です。")
+                    ViewBottomMsg(VB.IIf(M_IsReadMode, "読み込みスタート", "書き込みスタート"), ColorTranslator.ToOle(Color.Blue))
                     VersionReadStart()
                     Timer1.Interval = 200
                     Timer1.Start()
@@ -815,6 +891,7 @@ labErr:
                     strDataReceived = SerialPort1.ReadLine
                     TextBox1.Text &= strDataReceived & vbCrLf
                     wl21Ver = strDataReceived
+                    SetTipVersion(wl21Ver)
 
                     trStep = 0
                     tr1stOr2nd = 1
@@ -823,10 +900,35 @@ labErr:
                     ' Progress reaches 5 once the version has been read. The first message item,
                     ' BA, starts on the next 100 ms tick.
                     prgCommStep.Value = 5
+                    ' A write goes on to the same items in the same order, written instead of read.
+                    If Not M_IsReadMode Then MessWriteStart()
                     Timer1.Interval = 100
                     Timer1.Start()
                 End If
             Case "WMS"
+                ' Jusin raises trStep to 2 once the unit has taken the item; the next one starts
+                ' here, and after TK the EEPROM.
+                If trStep = 2 Then
+                    Timer1.Stop()
+                    Dim intItem As Integer = Array.IndexOf(WRITE_ITEMS, msFlg)
+                    prgCommStep.Value = WRITE_PROGRESS(intItem)
+                    If intItem < UBound(WRITE_ITEMS) Then
+                        msFlg = WRITE_ITEMS(intItem + 1)
+                        MessWriteStart()
+                    Else
+                        EepWriteStart()
+                    End If
+                    Timer1.Start()
+                End If
+            Case "WEP"
+                If trStep = 2 Then
+                    Timer1.Stop()
+                    trFlg = ""
+                    prgCommStep.Value = 100
+                    ViewBottomMsg("書き込み終了", ColorTranslator.ToOle(Color.Blue))
+                    TransLogWrite()
+                    Step3()
+                End If
             Case "RMS"
                 ' trStep 1 is advanced only by Jusin. Until the length byte arrives, this branch
                 ' does nothing on each 300 ms tick.
@@ -1490,7 +1592,7 @@ labErr:
                         prgCommStep.Value = 100
                         ViewBottomMsg("読み込み終了", ColorTranslator.ToOle(Color.Blue))
                         ' The log is written before Step3. Step3 closes the port and sets the
-                        ' Cancel button to "閉じる", which FormClosing treats as a completed read.
+                        ' Cancel button to "閉じる", which FormClosing treats as a completed transfer.
                         TransLogWrite()
                         Step3()
                         Exit Sub
