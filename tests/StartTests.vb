@@ -40,4 +40,20 @@ Public Class StartTests
         Assert.False(FileExists(dir))
     End Sub
 
+    <Fact>
+    Public Sub TheMessageCodeTablesComeFromTheSettingsFile()
+        Dim strCfg As String = GetCfgFileName()
+        IO.File.WriteAllLines(strCfg, {"[" & GSTR_FREE_MESSAGE_SECTION & "]", "11=ア", "12=イ"})
+        Try
+            ReadTransCodes()
+        Finally
+            IO.File.Delete(strCfg)
+        End Try
+        Dim strDisp As String = ""
+        Assert.Equal("12", CharConvQcast("イ", strDisp))
+        Assert.Equal("イ", strDisp)
+        Assert.Equal("アイ", ConvKuten2SJIS("*2*21112"))
+        Assert.Equal("", CharConvQcast("ウ", strDisp))
+    End Sub
+
 End Class
