@@ -153,6 +153,7 @@ ErrorHandler:
 
 
         Next i
+        g.ReleaseHdc(hdc)
 	End Sub
 
 End Class

@@ -128,4 +128,33 @@ Public Class SendTests
         Assert.Equal("c", slst.GetObject_Renamed(slst.IndexOf("0999999999")))
     End Sub
 
+    <Fact>
+    Public Sub ThePortDialogKeepsTheChosenComPort()
+        Dim strComFile As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "COM.txt")
+        IO.File.Delete(strComFile)
+        useComNo = -1
+        Try
+            ' This machine lists no COMn port, so the name is added to the list as a user's input.
+            Using dlg As New FrmSelCommPort()
+                dlg.Show()
+                dlg.cmbPortName.Items.Add("COM3")
+                dlg.cmbPortName.SelectedItem = "COM3"
+                dlg.cmdOk.PerformClick()
+            End Using
+            Assert.Equal("COM3", IO.File.ReadAllText(strComFile))
+            Assert.Equal(3, useComNo)
+
+            ' Opened again, the prompt line is selected; OK saves nothing.
+            Using dlg As New FrmSelCommPort()
+                dlg.Show()
+                Assert.Equal(0, dlg.cmbPortName.SelectedIndex)
+                dlg.cmdOk.PerformClick()
+            End Using
+            Assert.Equal("COM3", IO.File.ReadAllText(strComFile))
+            Assert.Equal(3, useComNo)
+        Finally
+            IO.File.Delete(strComFile)
+        End Try
+    End Sub
+
 End Class

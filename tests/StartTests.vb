@@ -56,4 +56,26 @@ Public Class StartTests
         Assert.Equal("", CharConvQcast("ウ", strDisp))
     End Sub
 
+    <Fact>
+    Public Sub CtrlShiftDOpensTheDebugWindowAndItsBarsPaint()
+        ' An exception in a paint handler goes to Application.ThreadException; the program has no
+        ' handler for it, so there it ends the program.
+        Dim paintError As Exception = Nothing
+        Dim onThreadException As Threading.ThreadExceptionEventHandler = Sub(sender, e) paintError = e.Exception
+        AddHandler Application.ThreadException, onThreadException
+        Using frm As frmWL21A20 = StartMainForm()
+            Dim onKeyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            onKeyDown.Invoke(frm, {New KeyEventArgs(Keys.Control Or Keys.Shift Or Keys.D)})
+            Dim dbg As FrmDontShow = Application.OpenForms.OfType(Of FrmDontShow)().Single()
+            Try
+                Assert.True(dbg.Visible)
+                dbg.Picture1.Refresh()
+            Finally
+                dbg.Close()
+                RemoveHandler Application.ThreadException, onThreadException
+            End Try
+        End Using
+        Assert.Null(paintError)
+    End Sub
+
 End Class
