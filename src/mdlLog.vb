@@ -178,6 +178,8 @@ Err_Renamed:
         'ファイルクローズ
         FileClose(intLogCnt)
 
+        ClearSysLogFile()
+
 Exit_Renamed:
         Exit Sub
 

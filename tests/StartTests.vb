@@ -78,4 +78,14 @@ Public Class StartTests
         Assert.Null(paintError)
     End Sub
 
+    <Fact>
+    Public Sub TheDebugWindowShowsTheLoggedError()
+        Dim strDesc As String = "debug window log test " & Guid.NewGuid().ToString()
+        ErrWrt(5, strDesc, "StartTests", 1)
+        Using dbg As New FrmDontShow()
+            dbg.G_showLogMsg()
+            Assert.Contains(strDesc, dbg.txtLog.Text)
+        End Using
+    End Sub
+
 End Class
