@@ -70,6 +70,7 @@ Partial Friend Class CStringList
 		Set(ByVal Value As Integer)
 			ReDim Preserve FList(Value)
 			FCapacity = Value
+			If FCount > Value Then FCount = Value
 		End Set
 	End Property
 	
@@ -87,8 +88,10 @@ Partial Friend Class CStringList
 		Set(ByVal Value As Boolean)
 			If Value <> FCaseSensitive Then
 				FCaseSensitive = Value
+				' Sorted is set again through its property, which sorts before it is True once more.
 				If Sorted Then
-					Call Sort()
+					FSorted = False
+					Sorted = True
 				End If
 			End If
 		End Set

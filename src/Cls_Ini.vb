@@ -115,9 +115,10 @@ Friend Class Cls_Ini
 					INI_File(0) = "[Dummy]"
 				End If
 			End If
-			Do While S < INI_SectCnt
+			' Lines after the last section header, such as comments, are copied too.
+			Do While S < INI_SectCnt Or K <= UBound(INI_File)
 				'セクション名？？
-				If CheckSect(INI_File(K)) Or K > UBound(INI_File) Then
+				If CheckSect(INI_File(K)) And S < INI_SectCnt Or K > UBound(INI_File) Then
 					ReDim Preserve StrAry(LastKey)
 					' A blank line is put before every section after the first, unless the
 					' previous line is already blank.
@@ -139,7 +140,7 @@ Friend Class Cls_Ini
 					S = S + 1
 					LastKey = LastKey + 1
 				Else
-					If CheckKey(INI_File(K)) = False Then
+					If CheckKey(INI_File(K)) = False And CheckSect(INI_File(K)) = False Then
 						'キー名以外はそのままコピー
 						ReDim Preserve StrAry(LastKey)
 						StrAry(LastKey) = INI_File(K)
@@ -327,17 +328,17 @@ Friend Class Cls_Ini
 								Exit For
 							End If
 						Next 
-						' No match leaves K at KeysCnt, so the key is appended as one more entry.
-						If INI_Sect(S).KeysCnt < 1 Or K > INI_Sect(S).KeysCnt - 1 Then
-							With INI_Sect(S)
-								ReDim Preserve .Keys(K)
-								.Keys(K) = ChangeKey(KeyName, Value)
-								.KeysCnt = .KeysCnt + 1
-							End With
-						End If
-						SetValue = True
-						Exit For
 					End If
+					' No match leaves K at KeysCnt, so the key is appended as one more entry.
+					If INI_Sect(S).KeysCnt < 1 Or K > INI_Sect(S).KeysCnt - 1 Then
+						With INI_Sect(S)
+							ReDim Preserve .Keys(K)
+							.Keys(K) = ChangeKey(KeyName, Value)
+							.KeysCnt = .KeysCnt + 1
+						End With
+					End If
+					SetValue = True
+					Exit For
 				End If
 			Next 
 		End If
@@ -440,6 +441,7 @@ Friend Class Cls_Ini
 		
 		'キー数の初期化
 		INI_SectCnt = -1
+		Erase INI_Sect
 		
 		'読み込んだINIのセクションとキーを別の配列へ展開
 		For LineCnt = LBound(INI_File) To UBound(INI_File)

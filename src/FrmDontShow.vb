@@ -110,7 +110,7 @@ ErrorHandler:
 	End Sub
 
 	Public Sub G_showLogMsg()
-		Dim intRoop As Short
+		Dim intRoop As Integer
 
 		txtLog.Text = ""
 
@@ -122,8 +122,8 @@ ErrorHandler:
 	End Sub
 
 	Private Sub Picture1_Paint(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.PaintEventArgs) Handles Picture1.Paint
-		Dim g As System.Drawing.Graphics = Me.CreateGraphics()
-		Dim hdc As System.IntPtr = g.GetHdc
+		Dim g As System.Drawing.Graphics = eventArgs.Graphics
+		Dim hdc As System.IntPtr
 		Dim i As Short
 
 		Dim m_hBrush_White As Integer
@@ -146,14 +146,16 @@ ErrorHandler:
 
             rc.Right_Renamed = rc.Left_Renamed + (Me.Picture1.ClientRectangle.Width / 16)
             rc.Bottom = Me.Picture1.ClientRectangle.Height
+            ' The HDC is released before the line is drawn, because the Graphics can't draw while
+            ' it is held.
+            hdc = g.GetHdc
             nResult = FillRect(hdc.ToInt32, rc, m_hBrush_Black)
+            g.ReleaseHdc(hdc)
 
-            Dim g2 As System.Drawing.Graphics = Me.Picture1.CreateGraphics()
-            g2.DrawLine(System.Drawing.Pens.Yellow, rc.Left_Renamed, 0, rc.Left_Renamed, rc.Bottom)
+            g.DrawLine(System.Drawing.Pens.Yellow, rc.Left_Renamed, 0, rc.Left_Renamed, rc.Bottom)
 
 
         Next i
-        g.ReleaseHdc(hdc)
 	End Sub
 
 End Class

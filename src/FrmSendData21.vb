@@ -182,6 +182,9 @@ Friend Class FrmSendData21
                 SerialPort1.Open()
             Catch ex As Exception
                 VB.MsgBox(ex.Message)
+                ' Another port can be chosen again.
+                cmdCom.Enabled = True
+                tmrStep1.Start()
                 Exit Sub
             End Try
         End If
@@ -569,7 +572,7 @@ labErr:
     End Sub
     ''' <summary>
     ''' Sends "RO" followed by the code in msFlg. An unknown msFlg sends an empty line. trStep is
-    ''' set to 0 here, and Timer1_Tick raises it to 1 after the write.
+    ''' set to 1 before the write, so Jusin takes the length byte even when the unit answers at once.
     ''' </summary>
     Private Sub MessReadStart()
         Dim strdata As String = ""
@@ -681,6 +684,7 @@ labErr:
         End If
 
         TextBox1.Text &= "->" & vbCrLf & strdata & vbCrLf & "<-" & vbCrLf
+        trStep = 1
         SerialPort1.WriteLine(strdata)
         trFlg = "RMS"
     End Sub
@@ -705,6 +709,7 @@ labErr:
         Dim strdata As String
         strdata = "RI"
         TextBox1.Text &= "->" & vbCrLf & strdata & vbCrLf & "<-" & vbCrLf
+        trStep = 1
         SerialPort1.WriteLine(strdata)
         trFlg = "REP"
 
@@ -938,8 +943,9 @@ labErr:
                     MessReadStart()
                     Timer1.Interval = 300
                     Timer1.Start()
-                    trStep = trStep + 1
                 ElseIf trStep = 2 Then
+                    ' The body is read once all rCnt bytes have come; until then each tick waits.
+                    If SerialPort1.BytesToRead < rCnt Then Exit Sub
                     Timer1.Stop()
                     trFlg = ""
 
@@ -1529,8 +1535,8 @@ labErr:
                     EepReadStart()
                     Timer1.Interval = 300
                     Timer1.Start()
-                    trStep = trStep + 1
                 ElseIf trStep = 2 Then
+                    If SerialPort1.BytesToRead < rCnt Then Exit Sub
                     Timer1.Stop()
                     trFlg = ""
 

@@ -432,7 +432,7 @@ ErrorHandler:
 				strMsg = strMsg & "通報先" & sNo & "：電話番号は" & CStr(24) & "桁まで設定できます。" & vbCrLf
 				If Not IsTabSel Then
 					Call SelectTab1()
-					txtTelNum(sNo).Focus()
+					txtTelNumSMS(sNo - 1).Focus()
 				End If
 				IsTabSel = True
 				IsErr = True
@@ -440,7 +440,7 @@ ErrorHandler:
 				strMsg = strMsg & "通報先" & sNo & "：この電話番号は登録できません。" & vbCrLf
 				If Not IsTabSel Then
 					Call SelectTab1()
-					txtTelNum(sNo).Focus()
+					txtTelNumSMS(sNo - 1).Focus()
 				End If
 				IsTabSel = True
 				IsErr = True

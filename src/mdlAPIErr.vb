@@ -4,7 +4,7 @@ Option Explicit On
 ''' Shared error state for the whole program. G_GetWinErrMsg fills G_lngLastErr and G_strLastErrMsg,
 ''' and other modules read them afterwards. There is one copy of each value per process, and every
 ''' call replaces both, so a caller that still needs an earlier code or message must copy it before
-''' the next call. GetLastError is declared as a 32-bit Integer, the same width as the Windows error
+''' the next call. Err.LastDllError is a 32-bit Integer, the same width as the Windows error
 ''' code, so no bits are lost. The value is signed, though: a code with the top bit set arrives as a
 ''' negative number, for example &amp;H80000000 as -2147483648.
 ''' </summary>
@@ -20,7 +20,7 @@ Module mdlAPIErr
 	'
 	' Global Api Number errors
 	' Always use this when an API call returns a Long number error
-	Public G_lngLastErr As Integer ' Last error collected using GetLastError
+	Public G_lngLastErr As Integer ' Last error collected using Err.LastDllError
 	''' <summary>
 	''' Until G_GetWinErrMsg first runs, this holds Nothing rather than an empty string, because a
 	''' String field starts as Nothing. After any call it holds a string, which may be empty. An
@@ -488,7 +488,7 @@ Module mdlAPIErr
 	Public Const ERROR_SETMARK_DETECTED As Short = 1103
 	''' <summary>
 	''' With the top bit set, this hex literal is a negative Integer: &amp;HC0000000 is -1073741824.
-	''' It matches only when GetLastError returns exactly that bit pattern.
+	''' It matches only when Err.LastDllError gives exactly that bit pattern.
 	''' </summary>
 	Public Const ERROR_SEVERITY_ERROR As Integer = &HC0000000
 	''' <summary>
@@ -667,8 +667,8 @@ Module mdlAPIErr
 	''' are only in the two shared variables.
 	''' </summary>
 	Public Sub G_GetWinErrMsg()
-		' Retrieve the last DLL error number
-		G_lngLastErr = GetLastError
+		' Retrieve the last DLL error number, as the runtime kept it after the failed call
+		G_lngLastErr = Err.LastDllError
 		' Map to a message string
 		' ** This routine is not localized **
 		Select Case G_lngLastErr
@@ -1601,7 +1601,7 @@ Module mdlAPIErr
 			' This matches only when the code equals -1073741824 exactly. It is not tested as a
 			' bit mask, so a value such as &HC0000005 (-1073741819) falls through to Case Else.
 			Case ERROR_SEVERITY_ERROR
-				G_strLastErrMsg = "このフックはグローバルでしか設定できません。"
+				G_strLastErrMsg = ""
 			Case ERROR_SEVERITY_INFORMATIONAL
 				G_strLastErrMsg = ""
 			' Code 0 ends in this branch because it is the first case with the value 0. Text for a

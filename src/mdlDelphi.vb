@@ -53,7 +53,9 @@ Module mdlDelphi
         If FileTimeToDosDateTime(tFileTime, iFileDate, iFileTime) = 0 Then
             Return -1
         End If
-        FileAge = iFileDate And &HFFFFF000 Or iFileTime
+        ' The DOS date goes in the high word and the time in the low word; the time comes back as a
+        ' Short, so its sign bits are masked off.
+        FileAge = (iFileDate << 16) Or (iFileTime And &HFFFF)
     End Function
 
     Public Function IsDigit(ByRef icChar As String) As Boolean

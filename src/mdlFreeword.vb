@@ -12,7 +12,7 @@ Module mdlFreeword
 
         Dim l As Integer, c As Integer, i As Integer
         Dim ret As Integer
-        Dim word(2) As Byte
+        Dim word() As Byte = {255, 255, 255}
 
         '変換テーブルにあるかを調査する
         If code.Length = 0 Then Return word
@@ -25,7 +25,7 @@ Module mdlFreeword
                 ret = ret + 1
                 ' The 0-based table position is written in decimal and read as hex, so "A" at
                 ' position 17 becomes Val("&H16") = 22. Characters missing from the table are
-                ' skipped, and unused bytes stay 0.
+                ' skipped, and unused bytes stay 255, the end code.
                 word(ret) = Val("&H" & CStr(i - 1))
             End If
         Next

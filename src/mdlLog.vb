@@ -7,7 +7,7 @@ Module mdlLog
     Private Const SYSTEM_LOG_FILE As String = "SYSTEM.LOG"
     Private Const LOG_LIST_NUM As Integer = 60000     'ログの最大数
     Public G_strLogMsg() As String                      'システムログ（メモリー）
-    Public G_intLogMsgCnt As Short                      'システムログカウンタ
+    Public G_intLogMsgCnt As Integer                    'システムログカウンタ
 
     ''' <summary>
     ''' Trims the log to its last LOG_LIST_NUM lines. It reads the file, deletes it, rewrites the
@@ -78,7 +78,7 @@ Module mdlLog
 
         For strLogMsgCnt = 1 To lngLogCnt
 
-            G_intLogMsgCnt = CShort(strLogMsgCnt)
+            G_intLogMsgCnt = CInt(strLogMsgCnt)
 
             ' G_strLogMsg grows by one slot per line, and index 0 is never filled.
             ReDim Preserve G_strLogMsg(G_intLogMsgCnt)

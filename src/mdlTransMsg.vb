@@ -78,9 +78,9 @@ Module mdlTransMsg
 			Application.DoEvents()
 		Next i
 		
-		' The limit is compared with the input length. Converted text beyond intTransMaxLen
-		' replaces the unconverted character in strErrMsg.
-		If intTransMaxLen < len_Renamed Then
+		' The limit is compared with the converted text length. Converted text beyond
+		' intTransMaxLen replaces the unconverted character in strErrMsg.
+		If intTransMaxLen < Len(StrConvTell) Then
 			strAddMsg = VB.Right(StrConvTell, Len(StrConvTell) - intTransMaxLen)
 			StrConvTell = VB.Left(StrConvTell, intTransMaxLen)
 		End If
@@ -286,7 +286,7 @@ L1:
 	Public Function IsZenkaku(ByVal S As String) As Boolean
 		Dim byteCode As Integer
 		' The high byte is the lead byte. A single-byte character gives 0.
-		byteCode = Asc(S) / 256 And 255
+		byteCode = Asc(S) >> 8 And 255
 		
 		IsZenkaku = mdlWindows.IsDBCSLeadByte(byteCode) <> 0
 	End Function

@@ -1074,12 +1074,15 @@ Err_Handler:
                     ' explicit vbNullChar plus the terminator that StringToCoTaskMemAnsi adds make
                     ' that pair.
                     udtFileStruct.pFrom = Marshal.StringToCoTaskMemAnsi(strFileName & vbNullChar)
-                    udtFileStruct.pTo = Marshal.StringToCoTaskMemAnsi(My.Application.Info.DirectoryPath & "\backup.ini")
+                    udtFileStruct.pTo = Marshal.StringToCoTaskMemAnsi(My.Application.Info.DirectoryPath & "\backup.ini" & vbNullChar)
                     udtFileStruct.fFlags = 0
                     udtFileStruct.fAnyOperationsAborted = False
                     udtFileStruct.hNameMappings = 0
                     udtFileStruct.lpszProgressTitle = Marshal.StringToCoTaskMemAnsi("設定ファイルのバックアップ")
                     ret = SHFileOperation(udtFileStruct)
+                    Marshal.FreeCoTaskMem(udtFileStruct.pFrom)
+                    Marshal.FreeCoTaskMem(udtFileStruct.pTo)
+                    Marshal.FreeCoTaskMem(udtFileStruct.lpszProgressTitle)
                     ' Deleting the original is what lets the Dir test below return "" so the
                     ' settings are written. It runs whatever SHFileOperation returned in ret.
                     Kill(strFileName)
@@ -1111,12 +1114,15 @@ Err_Handler:
                     udtFileStruct.hWnd = lngHwnd
                     udtFileStruct.wFunc = 2
                     udtFileStruct.pFrom = Marshal.StringToCoTaskMemAnsi(strFileName & vbNullChar)
-                    udtFileStruct.pTo = Marshal.StringToCoTaskMemAnsi(My.Application.Info.DirectoryPath & "\backup.ini")
+                    udtFileStruct.pTo = Marshal.StringToCoTaskMemAnsi(My.Application.Info.DirectoryPath & "\backup.ini" & vbNullChar)
                     udtFileStruct.fFlags = 0
                     udtFileStruct.fAnyOperationsAborted = False
                     udtFileStruct.hNameMappings = 0
                     udtFileStruct.lpszProgressTitle = Marshal.StringToCoTaskMemAnsi("設定ファイルの書き込み")
                     ret = SHFileOperation(udtFileStruct)
+                    Marshal.FreeCoTaskMem(udtFileStruct.pFrom)
+                    Marshal.FreeCoTaskMem(udtFileStruct.pTo)
+                    Marshal.FreeCoTaskMem(udtFileStruct.lpszProgressTitle)
                     Kill(strFileName)
 
                 End If

@@ -65,6 +65,22 @@ Public Class FileMenuTests
     End Sub
 
     <Fact>
+    Public Sub AnIniFileReadAgainAndSavedKeepsItsSectionsAndComments()
+        Dim strFile As String = Path.Combine(M_strDir, "c.INI")
+        File.WriteAllLines(strFile, {"[A]", "a=1", "[B]", ";note"})
+        Dim clsIni As New Cls_Ini
+        clsIni.Path = strFile
+        clsIni.Read()
+        Assert.True(clsIni.Read())
+        Assert.Equal(1, clsIni.KeyCount(SectionName:="A"))
+
+        Assert.True(clsIni.SetValue("B", "b", "2"))
+        Assert.Equal(2, clsIni.SectCount)
+        clsIni.Save()
+        Assert.Equal({"[A]", "a=1", "", "[B]", "b=2", ";note"}, File.ReadAllLines(strFile))
+    End Sub
+
+    <Fact>
     Public Sub OpeningAMissingFileLeavesTheSettings()
         udtWL21A20NowCfg.strTelNumb(1) = "0312345678"
         Assert.Equal(-1S, ReadConfigFile(Path.Combine(M_strDir, "none.INI"), 0))

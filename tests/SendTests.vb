@@ -126,6 +126,25 @@ Public Class SendTests
         slst.Sorted = True
         Assert.Equal({"0120000000", "0312345678", "0999999999"}, {slst.Strings_Renamed(0), slst.Strings_Renamed(1), slst.Strings_Renamed(2)})
         Assert.Equal("c", slst.GetObject_Renamed(slst.IndexOf("0999999999")))
+
+        ' A sorted list is sorted again when its comparison changes, so Find still finds.
+        slst.AddObject("a", "d")
+        slst.AddObject("B", "e")
+        slst.CaseSensitive = True
+        Assert.Equal({"0120000000", "0312345678", "0999999999", "B", "a"}, Enumerable.Range(0, slst.Count).Select(Function(i) slst.Strings_Renamed(i)))
+        Dim idx As Integer
+        Assert.True(slst.Find("a", idx))
+        Assert.Equal(4, idx)
+    End Sub
+
+    <Fact>
+    Public Sub ADialStringReportsTheCharacterItCannotSend()
+        Dim strCode As String = ""
+        Dim strErr As String = ""
+        Assert.Equal("0312345678", StrConvTell("0312345678X", 10S, strCode, strErr, True))
+        Assert.Equal("X", strErr)
+        Assert.Equal("03123", StrConvTell("0312345678", 5S, strCode, strErr, True))
+        Assert.Equal("45678", strErr)
     End Sub
 
     <Fact>

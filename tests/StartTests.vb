@@ -38,6 +38,11 @@ Public Class StartTests
         Assert.True(FileExists(dir & "\Step1.bmp"))
         Assert.False(FileExists(dir & "\Step9.bmp"))
         Assert.False(FileExists(dir))
+
+        ' FileAge packs the DOS date in the high word and the time in the low word.
+        Dim strFile As String = IO.Path.Combine(dir, "Step1.bmp")
+        IO.File.SetLastWriteTime(strFile, New DateTime(2026, 12, 15, 17, 30, 4))
+        Assert.Equal(((2026 - 1980) << 25) Or (12 << 21) Or (15 << 16) Or (17 << 11) Or (30 << 5) Or 2, FileAge(strFile))
     End Sub
 
     <Fact>
@@ -70,6 +75,11 @@ Public Class StartTests
             Try
                 Assert.True(dbg.Visible)
                 dbg.Picture1.Refresh()
+                ' The slot lines are drawn on the picture box's own paint surface.
+                Using bmp As New Drawing.Bitmap(dbg.Picture1.Width, dbg.Picture1.Height)
+                    dbg.Picture1.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+                    Assert.Equal(Drawing.Color.Yellow.ToArgb(), bmp.GetPixel(CInt(8 * dbg.Picture1.ClientRectangle.Width / 16), bmp.Height \ 2).ToArgb())
+                End Using
             Finally
                 dbg.Close()
                 RemoveHandler Application.ThreadException, onThreadException
@@ -86,6 +96,20 @@ Public Class StartTests
             dbg.G_showLogMsg()
             Assert.Contains(strDesc, dbg.txtLog.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ALogOfMoreThan32767LinesIsKeptWhole()
+        Dim strLog As String = GetSysLogFileName()
+        IO.File.WriteAllLines(strLog, Enumerable.Repeat("old line", 32767))
+        Try
+            ErrWrt(5, "the 32768th line", "StartTests", 1)
+            Assert.Equal(32768, G_intLogMsgCnt)
+            Assert.Contains("the 32768th line", G_strLogMsg(32768))
+            Assert.Equal(32768, IO.File.ReadAllLines(strLog).Length)
+        Finally
+            IO.File.Delete(strLog)
+        End Try
     End Sub
 
 End Class
