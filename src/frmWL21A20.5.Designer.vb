@@ -1,4 +1,0 @@
-Partial Class frmWL21A20
-    Inherits System.Windows.Forms.Form
-
-End Class
