@@ -383,26 +383,26 @@ Friend Class FrmSendData21
 
         If M_IsReadMode Then
             'Readメソッドでコンフィグ情報を読み込む
-            If G_intEditWlType = 7 Then '事前にWL21、WL21A20のどちらにするかを設定
+            If G_intEditWlType = WL21A20A Then '事前にWL21、WL21A20のどちらにするかを設定
 
-                strMsg = strMsg & "WhiteLock21A20"
+                strMsg = strMsg & G_OEM_SNAME_21A20
 
             Else
 
-                strMsg = strMsg & "WhiteLock21A20"
+                strMsg = strMsg & G_OEM_SNAME_21A20
 
             End If
             strMsg = strMsg & " から設定内容を転送します。"
 
         Else
             'writeメソッドでコンフィグ情報を書き込む
-            If G_intEditWlType = 7 Then '事前にWL21、WL21A20のどちらにするかを設定
+            If G_intEditWlType = WL21A20A Then '事前にWL21、WL21A20のどちらにするかを設定
 
-                strMsg = strMsg & "WhiteLock21A20"
+                strMsg = strMsg & G_OEM_SNAME_21A20
 
             Else
 
-                strMsg = strMsg & "WhiteLock21A20"
+                strMsg = strMsg & G_OEM_SNAME_21A20
 
             End If
 

@@ -307,10 +307,10 @@ Partial Friend Class frmWL21A20
 
         If chkInAB(Index).CheckState = System.Windows.Forms.CheckState.Unchecked Then
             ' Same 0-based TabIndex convention as nudIN, so box 0 writes intSettenType(1). Only
-            ' Unchecked stores 0; Checked and Indeterminate both store 1.
-            udtWL21A20NowCfg.intSettenType(Index + 1) = 0
+            ' Unchecked stores A_SETTEN; Checked and Indeterminate both store B_SETTEN.
+            udtWL21A20NowCfg.intSettenType(Index + 1) = A_SETTEN
         Else
-            udtWL21A20NowCfg.intSettenType(Index + 1) = 1
+            udtWL21A20NowCfg.intSettenType(Index + 1) = B_SETTEN
         End If
 
         UpdateControls()
@@ -353,7 +353,7 @@ Partial Friend Class frmWL21A20
             ' index. Rows 1 to 6 use i for the settings and i - 1 for the controls. The frame
             ' color, tooltips and the 全解除 caption are reset on every refresh, whatever the row
             ' state.
-            For i = 1 To 6
+            For i = 1 To WL21A20_TEL_MAXNUM
 
                 '電話番号が登録されていないときは、その行のすべてのチェックを無効にする
                 blnTelNoEnabled = IsTelNumber(udtWL21A20NowCfg.strTelNumb(i))
@@ -416,7 +416,7 @@ Partial Friend Class frmWL21A20
         'SMS設定
         If TabControl1.SelectedIndex = 2 Then
 
-            For i = 1 To 6
+            For i = 1 To WL21A20_TEL_MAXNUM
 
                 '電話番号が登録されていないときは、その行のすべてのチェックを無効にする
                 blnTelNoEnabled = IsTelNumber(udtWL21A20NowCfg.strTelNumbSMS(i))
@@ -584,7 +584,7 @@ Partial Friend Class frmWL21A20
             lblNoSyozaiti.Text = intMessageLen_Syozaiti
 
             '文字数が２５文字を超えていたら
-            If intMessageLen_Syozaiti > 25 Then
+            If intMessageLen_Syozaiti > SYOZAITI_INFO_MAX Then
                 '文字色を赤にする
                 lblNoSyozaiti.ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 0, 0))
             Else
@@ -614,7 +614,7 @@ Partial Friend Class frmWL21A20
             lblNoHassei.Text = intMessageLen_Hassei
 
             '文字数が８文字を超えていたら
-            If intMessageLen_Hassei > 8 Then
+            If intMessageLen_Hassei > HASSEI_HD_MAX Then
                 '文字色を赤にする
                 lblNoHassei.ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 0, 0))
             Else
@@ -644,7 +644,7 @@ Partial Friend Class frmWL21A20
             lblNoKaijo.Text = intMessageLen_Kaijo
 
             '文字数が８文字を超えていたら
-            If intMessageLen_Kaijo > 8 Then
+            If intMessageLen_Kaijo > KAJO_HD_MAX Then
                 '文字色を赤にする
                 lblNoKaijo.ForeColor = System.Drawing.ColorTranslator.FromOle(RGB(255, 0, 0))
             Else

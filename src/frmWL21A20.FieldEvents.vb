@@ -47,14 +47,14 @@ Partial Friend Class frmWL21A20
         strToolTipText = strToolTipText & "'-'(ﾊｲﾌﾝ)は入力不要です"
         strToolTipText = strToolTipText & vbCrLf & "最大桁数24桁。外線発信するときは取扱説明書を参照。"
         ' Telephone boxes 1 to 6 share one tooltip.
-        For intIndex = 1 To 6
+        For intIndex = 1 To WL21A20_TEL_MAXNUM
             ToolTip1.SetToolTip(txtTelNum(intIndex), strToolTipText)
         Next intIndex
         strToolTipText = "外部信号入力に接続する信号を選択します。"
         strToolTipText = strToolTipText & "a接点はチェック無し、b接点はチェックを入れます。"
         strToolTipText = strToolTipText & vbCrLf & "チェックを入れた信号は警報無しのとき、短絡状態でなければなりません"
         ' chkInAB is zero-based, so this loop covers elements 0 to 7.
-        For intIndex = 1 To 8
+        For intIndex = 1 To SETTEN_MAX_NUM
             ToolTip1.SetToolTip(chkInAB(intIndex - 1), strToolTipText)
         Next intIndex
         strToolTipText = "入力信号が警報時に送信する内容、全角22文字以内で設定して下さい"
@@ -487,15 +487,15 @@ Partial Friend Class frmWL21A20
     '***********************************************************
     Private Sub RdbKaisen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbKaisenDial.CheckedChanged, rdbKaisenPush.CheckedChanged, rdbKaisenJidou.CheckedChanged
         ' CheckedChanged fires on the button being unchecked as well as on the one being checked.
-        ' Because the value is read from all three buttons, both calls store the same result: 0
-        ' for automatic, 1 for push, 2 for dial. If none is checked, the stored value is left as
-        ' it was.
+        ' Because the value is read from all three buttons, both calls store the same result:
+        ' AUTO_DETECT for automatic, TONE_DIAL for push, PULSE_DIAL for dial. If none is checked,
+        ' the stored value is left as it was.
         If rdbKaisenJidou.Checked Then
-            udtWL21A20NowCfg.intDialType = 0
+            udtWL21A20NowCfg.intDialType = AUTO_DETECT
         ElseIf rdbKaisenPush.Checked Then
-            udtWL21A20NowCfg.intDialType = 1
+            udtWL21A20NowCfg.intDialType = TONE_DIAL
         ElseIf rdbKaisenDial.Checked Then
-            udtWL21A20NowCfg.intDialType = 2
+            udtWL21A20NowCfg.intDialType = PULSE_DIAL
         End If
         '画面表示の更新
         Call UpdateControls()

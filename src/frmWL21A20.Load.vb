@@ -56,9 +56,10 @@ Partial Class frmWL21A20
         objWLIni.Path = GetCfgFileName()
         objWLIni.Read()
 
-        ' Type 7 reads "手順文字列Ａ"; every other type, which after the check in Load means 8, reads
-        ' "手順文字列Ｄ". If neither key is in that section, both commands are left as empty strings.
-        strSection = IIf(G_intEditWlType = 7, "手順文字列Ａ", "手順文字列Ｄ")
+        ' WL21A20A reads "手順文字列Ａ"; every other type, which after the check in Load means
+        ' WL21A20D, reads "手順文字列Ｄ". If neither key is in that section, both commands are left as
+        ' empty strings.
+        strSection = IIf(G_intEditWlType = WL21A20A, "手順文字列Ａ", "手順文字列Ｄ")
         objWLIni.Section = strSection
         M_sFreeTelCommand = objWLIni.GetString("タダ電通報", "")
         M_sToneModemCommand = objWLIni.GetString("トーンモデム", "")
@@ -70,13 +71,13 @@ Partial Class frmWL21A20
     ''' G_intEditWlType as in ReadSettings. Each key is an entry's name and its value the entry's data.
     ''' </summary>
     Private Sub ReadMailCenterList()
-        G_slstCenterList = ReadCfgList(IIf(G_intEditWlType = 7, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION))
+        G_slstCenterList = ReadCfgList(IIf(G_intEditWlType = WL21A20A, GSTR_CENTER_INFO_A_SECTION, GSTR_CENTER_INFO_D_SECTION))
         G_slstCenterNotes = ReadCfgList(GSTR_CENTER_NOTES_SECTION)
     End Sub
 
     Private Sub ReadAnswerList()
-        G_slstAnswerList = ReadCfgList(IIf(G_intEditWlType = 7, GSTR_ANSWER_INFO_A_SECTION, GSTR_ANSWER_INFO_D_SECTION))
-        G_slstAnswerNotes = ReadCfgList(IIf(G_intEditWlType = 7, GSTR_ANSWER_NOTES_A_SECTION, GSTR_ANSWER_NOTES_D_SECTION))
+        G_slstAnswerList = ReadCfgList(IIf(G_intEditWlType = WL21A20A, GSTR_ANSWER_INFO_A_SECTION, GSTR_ANSWER_INFO_D_SECTION))
+        G_slstAnswerNotes = ReadCfgList(IIf(G_intEditWlType = WL21A20A, GSTR_ANSWER_NOTES_A_SECTION, GSTR_ANSWER_NOTES_D_SECTION))
     End Sub
 
     Private Sub ReadProviderList()
@@ -143,12 +144,12 @@ Partial Class frmWL21A20
         chkZenOrTeiIn.Initialize()
         chkTeihukuIN.Initialize()
 
-        ' Only types 7 and 8 are supported; anything else becomes 7. This has to happen before
-        ' ReadSettings, which uses the type to choose its INI section, and before anything else in
-        ' Load that reads G_intEditWlType.
-        If G_intEditWlType <> 7 _
-       And G_intEditWlType <> 8 Then
-            G_intEditWlType = 7
+        ' Only WL21A20A and WL21A20D are supported; anything else becomes WL21A20A. This has to
+        ' happen before ReadSettings, which uses the type to choose its INI section, and before
+        ' anything else in Load that reads G_intEditWlType.
+        If G_intEditWlType <> WL21A20A _
+       And G_intEditWlType <> WL21A20D Then
+            G_intEditWlType = WL21A20A
         End If
 
         '------------------------------------------
@@ -232,7 +233,7 @@ Partial Class frmWL21A20
         ' after the first the selected index equals its value.
         cmbSMSTeikiJikan.Items.Clear()
         cmbSMSTeikiJikan.Items.Add(SMS_TEIKI_NASI)
-        For iIdx = 1 To 240
+        For iIdx = 1 To TEIKI_HOUR_MAX
             cmbSMSTeikiJikan.Items.Add(iIdx)
         Next
         '   IO入力時の通報先 SMS
@@ -486,7 +487,7 @@ Partial Class frmWL21A20
         txtTelNum(5) = _txtTelNum_5
         txtTelNum(6) = _txtTelNum_6
 
-        For iIdx = 1 To 6
+        For iIdx = 1 To WL21A20_TEL_MAXNUM
             AddHandler txtTelNum(iIdx).Leave, AddressOf TxtTelNum_Leave
             AddHandler txtTelNum(iIdx).TextChanged, AddressOf TxtTelNum_TextChanged
         Next iIdx

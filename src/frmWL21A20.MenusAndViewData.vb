@@ -49,7 +49,7 @@ Partial Friend Class frmWL21A20
 		If DoFileOpen(dlgFileActionOpen.FileName) Then
 			UpdateControls()
 		Else
-			MsgBox(dlgFileActionOpen.FileName & "は開けませんでした", MsgBoxStyle.Exclamation, "WL21A設定")
+			MsgBox(dlgFileActionOpen.FileName & "は開けませんでした", MsgBoxStyle.Exclamation, APPLICATION_TITLE)
 		End If
 		
 ErrorExit: 
@@ -150,9 +150,9 @@ ErrorHandler:
 		Dim sCnt As Short
 		
 		IsUpdateControls = False
-		' The loop is fixed at six destinations. Checkbox arrays are zero-based and txtTelNum is
-		' one-based.
-		For sCnt = 1 To 6
+		' The loop covers the WL21A20_TEL_MAXNUM destinations. Checkbox arrays are zero-based and
+		' txtTelNum is one-based.
+		For sCnt = 1 To WL21A20_TEL_MAXNUM
 			txtTelNum(sCnt).Text = udtWL21A20NowCfg.strTelNumb(sCnt)
 			chkIN1(sCnt - 1).Checked = udtWL21A20NowCfg.blnIN1(sCnt)
 			chkIN2(sCnt - 1).Checked = udtWL21A20NowCfg.blnIN2(sCnt)
@@ -195,7 +195,7 @@ ErrorHandler:
 			rdbTuuhouAll.Checked = True
 		End If
 		For sCnt = 1 To UBound(udtWL21A20NowCfg.intSettenType)
-			chkInAB(sCnt - 1).CheckState = VB.IIf(udtWL21A20NowCfg.intSettenType(sCnt) = 0, System.Windows.Forms.CheckState.Unchecked, System.Windows.Forms.CheckState.Checked)
+			chkInAB(sCnt - 1).CheckState = VB.IIf(udtWL21A20NowCfg.intSettenType(sCnt) = A_SETTEN, System.Windows.Forms.CheckState.Unchecked, System.Windows.Forms.CheckState.Checked)
 		Next sCnt
 		For sCnt = 1 To UBound(udtWL21A20NowCfg.lngChatTime)
 			nudIN(sCnt - 1).Value = udtWL21A20NowCfg.lngChatTime(sCnt)
@@ -208,9 +208,9 @@ ErrorHandler:
 		nudITeiFuku.Value = udtWL21A20NowCfg.lngPowerCutTime
 		'End Edit 1.60
 		Select Case udtWL21A20NowCfg.intDialType
-			Case 1
+			Case TONE_DIAL
 				rdbKaisenPush.Checked = True
-			Case 2
+			Case PULSE_DIAL
 				rdbKaisenDial.Checked = True
 			Case Else
 				rdbKaisenJidou.Checked = True
@@ -399,7 +399,7 @@ ErrorHandler:
 		IsErr = False  ' エラーかどうか
 		
 		' No1 - 6
-		For sNo = 1 To 6
+		For sNo = 1 To WL21A20_TEL_MAXNUM
 			' An empty number is accepted. Anything longer than 24 characters is rejected.
 			strTel = udtWL21A20NowCfg.strTelNumb(sNo)
 			If Len(strTel) = 0 Then
@@ -424,7 +424,7 @@ ErrorHandler:
 		Next sNo
 		
 		' No1-6SMS
-		For sNo = 1 To 6
+		For sNo = 1 To WL21A20_TEL_MAXNUM
 			strTel = udtWL21A20NowCfg.strTelNumbSMS(sNo)
 			
 			If Len(strTel) = 0 Then

@@ -23,8 +23,8 @@ Module mdlLog
         '　備考      　:
         ' =========================================================================
         On Error GoTo Err_Renamed
-        ' Indexes 1 to 60000 are used and slot 0 stays empty, matching LOG_LIST_NUM.
-        Dim E_strLogMsg(60000) As String
+        ' Indexes 1 to LOG_LIST_NUM are used and slot 0 stays empty.
+        Dim E_strLogMsg(LOG_LIST_NUM) As String
 
         Dim intLogCnt As Short
         Dim strLogFileName As String
@@ -111,7 +111,7 @@ Err_Renamed:
 
         WriteSysLogMsg(msg)
 
-        MsgBox(msg, MsgBoxStyle.Exclamation, "WL21A設定")
+        MsgBox(msg, MsgBoxStyle.Exclamation, APPLICATION_TITLE)
 
     End Sub
     Public Function GetSysLogFileName()
@@ -162,9 +162,7 @@ Err_Renamed:
         '空きチャネル番号を取得
         intLogCnt = CShort(FreeFile())
 
-        ' This must name the same file as SYSTEM_LOG_FILE, which ClearSysLogFile and
-        ' GetSysLogFileName use.
-        strLogFileName = My.Application.Info.DirectoryPath & "\SYSTEM.LOG"
+        strLogFileName = My.Application.Info.DirectoryPath & "\" & SYSTEM_LOG_FILE
 
         ' Each line is prefixed with the date and the time to the second, as "yyyy/MM/dd HH:mm:ss
         ' message".

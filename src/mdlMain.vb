@@ -57,7 +57,7 @@ Module mdlMain
         stw.Close()
 
         useComNo = -1
-        G_intEditWlType = 7
+        G_intEditWlType = WL21A20A
         ' The dialog is modal, so Main waits here until the form closes and then restores the
         ' cursor.
         frmWL21A20.ShowDialog()

@@ -1583,7 +1583,7 @@ Err_Handler:
         '接点入力タイプ
         Dim LL As Short
         For LL = 1 To UBound(udtWL21A20.intSettenType)
-            udtWL21A20.intSettenType(LL) = 0 '全て常開接点・接点入力端子解放時ON
+            udtWL21A20.intSettenType(LL) = A_SETTEN '全て常開接点・接点入力端子解放時ON
         Next LL
 
         For LL = 1 To UBound(udtWL21A20.strTelNumb)
@@ -2499,7 +2499,7 @@ Err_Handler:
 
     'SMS通報設定をチェックする
     Public Function ChkSMS() As Short
-        ' The 0 to 240 range is checked first, so -2 can appear even when no target uses the
+        ' The 0 to TEIKI_HOUR_MAX range is checked first, so -2 can appear even when no target uses the
         ' regular report. The remaining checks, in order, apply only when an SMS target with a
         ' number has the regular report assigned: hours of 0 give -1, an empty procedure -3, and
         ' an empty center number -4.
@@ -2515,8 +2515,7 @@ Err_Handler:
                 End If
             End If
         Next
-        ' 240 has the same value as TEIKI_HOUR_MAX.
-        If (udtWL21A20NowCfg.intSMSTeikiJikan < 0 OrElse udtWL21A20NowCfg.intSMSTeikiJikan > 240) Then
+        If (udtWL21A20NowCfg.intSMSTeikiJikan < 0 OrElse udtWL21A20NowCfg.intSMSTeikiJikan > TEIKI_HOUR_MAX) Then
             ChkSMS = -2  'SMS定期通報時間設定が不正
             Exit Function
 
