@@ -501,8 +501,8 @@ Friend Class Cls_Ini
 		INI_Mode = False
 		INI_SectCnt = 0
 		INI_Section = ""
-		INI_File = CType(Nothing, String())
-		INI_Sect = CType(Nothing, INISection())
+		INI_File = Nothing
+		INI_Sect = Nothing
 	End Sub
 	
 	'INIに書き込む整数

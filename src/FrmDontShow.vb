@@ -103,7 +103,6 @@ ErrorHandler:
 
 		strBuff = My.Application.Info.DirectoryPath & "\" & TRANS_LOG_FILE
 		If FileExists(strBuff) Then
-            strBuff = My.Application.Info.DirectoryPath & "\" & TRANS_LOG_FILE
 			Kill(strBuff)
 		End If
 

@@ -433,7 +433,7 @@ labEnd:
         Exit Sub
 labErr:
         ' Erl returns 0 unless the failing statement carries a VB line number.
-        ErrMsg(Err.Number, Err.Description, MODULE_NAME, CInt(Erl()))
+        ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
         FrmDontShow.G_showLogMsg()
         Resume labEnd
     End Sub
@@ -468,7 +468,7 @@ labErr:
 labEnd:
         Exit Function
 labErr:
-        ErrMsg(Err.Number, Err.Description, MODULE_NAME, CInt(Erl()))
+        ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
         FrmDontShow.G_showLogMsg()
         Step2 = -1
         Resume labEnd
@@ -526,7 +526,7 @@ labErr:
 labEnd:
         Exit Sub
 labErr:
-        ErrMsg(Err.Number, Err.Description, MODULE_NAME, CInt(Erl()))
+        ErrMsg(Err.Number, Err.Description, MODULE_NAME, Erl())
         FrmDontShow.G_showLogMsg()
         Resume labEnd
     End Sub

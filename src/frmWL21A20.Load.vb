@@ -37,8 +37,6 @@ Partial Class frmWL21A20
         strTitleBar = "非常通報装置 WhiteLock21A20の設定"
         If G_strEditFileName <> "" Then
             strTitleBar = G_strEditFileName & " - " & strTitleBar
-        Else
-            strTitleBar = strTitleBar
         End If
         Me.Text = strTitleBar
 

@@ -404,7 +404,7 @@ ErrorHandler:
 			strTel = udtWL21A20NowCfg.strTelNumb(sNo)
 			If Len(strTel) = 0 Then
 			ElseIf Len(strTel) > 24 Then
-				strMsg = strMsg & "通報先" & sNo & "：電話番号は" & CStr(24) & "桁まで設定できます。" & vbCrLf
+				strMsg = strMsg & "通報先" & sNo & "：電話番号は24桁まで設定できます。" & vbCrLf
 				If Not IsTabSel Then
 					Call SelectTab1()
 					txtTelNum(sNo).Focus()
@@ -429,7 +429,7 @@ ErrorHandler:
 			
 			If Len(strTel) = 0 Then
 			ElseIf Len(strTel) > 24 Then
-				strMsg = strMsg & "通報先" & sNo & "：電話番号は" & CStr(24) & "桁まで設定できます。" & vbCrLf
+				strMsg = strMsg & "通報先" & sNo & "：電話番号は24桁まで設定できます。" & vbCrLf
 				If Not IsTabSel Then
 					Call SelectTab1()
 					txtTelNumSMS(sNo - 1).Focus()

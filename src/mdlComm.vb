@@ -157,7 +157,7 @@ Module mdlComm
             desL = CByte(desL + &H7)
         End If
 
-        i = CByte(src >> 4)
+        i = src >> 4
         desU = CByte(i Or &H30)
 
         If desU > &H39 Then
@@ -196,7 +196,7 @@ Module mdlComm
 
         ' The Byte shift drops the upper bits, so only the low nibble of srcU remains. Example:
         ' '3','C' give &H30 Or &HC = &H3C.
-        bytResult = CByte(srcU << 4)
+        bytResult = srcU << 4
 
         If srcL > &H39 Then
             srcL = CByte(srcL - &H7)
@@ -280,15 +280,15 @@ Module mdlComm
         ' Example: &H09,&H01,&H2F gives "09012".
         Do
             k = CByte(srcB(i) And &HF0)
-            If CByte(k) = CByte(&HF0) Then Exit Do
-            k = CByte(k >> 4)
-            ex(CInt(i * 2)) = ChgTelMark(k)
-            endflg = CInt(i * 2)
+            If k = &HF0 Then Exit Do
+            k = k >> 4
+            ex(i * 2) = ChgTelMark(k)
+            endflg = i * 2
             '下位4ビットチェック&F
             k = CByte(srcB(i) And &HF)
-            If CByte(k) = CByte(&HF) Then Exit Do
-            ex(CInt(i * 2 + 1)) = ChgTelMark(k)
-            endflg = CInt(i * 2 + 1)
+            If k = &HF Then Exit Do
+            ex(i * 2 + 1) = ChgTelMark(k)
+            endflg = i * 2 + 1
             i += 1
         Loop Until (i > 11)
 
@@ -300,7 +300,7 @@ Module mdlComm
 
         ReDim des(endflg)
         For j = 0 To endflg
-            des(j) = CByte(ex(j))
+            des(j) = ex(j)
         Next
 
         str = System.Text.Encoding.ASCII.GetString(des)
@@ -334,15 +334,15 @@ Module mdlComm
         i = 0
         Do
             k = CByte(srcB(i) And &HF0)
-            If CByte(k) = CByte(&HF0) Then Exit Do
-            k = CByte(k >> 4)
-            ex(CInt(i * 2)) = CByte(k Or &H30)
-            endflg = CInt(i * 2)
+            If k = &HF0 Then Exit Do
+            k = k >> 4
+            ex(i * 2) = CByte(k Or &H30)
+            endflg = i * 2
             '下位4ビットチェック&F
             k = CByte(srcB(i) And &HF)
-            If CByte(k) = CByte(&HF) Then Exit Do
-            ex(CInt(i * 2 + 1)) = CByte(k Or &H30)
-            endflg = CInt(i * 2 + 1)
+            If k = &HF Then Exit Do
+            ex(i * 2 + 1) = CByte(k Or &H30)
+            endflg = i * 2 + 1
             i += 1
         Loop Until (i > 3)
 
@@ -353,7 +353,7 @@ Module mdlComm
 
         ReDim des(endflg)
         For j = 0 To endflg
-            des(j) = CByte(ex(j))
+            des(j) = ex(j)
         Next
 
         str = System.Text.Encoding.ASCII.GetString(des)
@@ -386,15 +386,15 @@ Module mdlComm
         i = 0
         Do
             k = CByte(srcB(i) And &HF0)
-            If CByte(k) = CByte(&HF0) Then Exit Do
-            k = CByte(k >> 4)
-            ex(CInt(i * 2)) = ChgTejyunMark(k)
-            endflg = CInt(i * 2)
+            If k = &HF0 Then Exit Do
+            k = k >> 4
+            ex(i * 2) = ChgTejyunMark(k)
+            endflg = i * 2
             '下位4ビットチェック&F
             k = CByte(srcB(i) And &HF)
-            If CByte(k) = CByte(&HF) Then Exit Do
-            ex(CInt(i * 2 + 1)) = ChgTejyunMark(k)
-            endflg = CInt(i * 2 + 1)
+            If k = &HF Then Exit Do
+            ex(i * 2 + 1) = ChgTejyunMark(k)
+            endflg = i * 2 + 1
             i += 1
         Loop Until (i > 9)
         If endflg = -1 Then
@@ -404,7 +404,7 @@ Module mdlComm
 
         ReDim des(endflg)
         For j = 0 To endflg
-            des(j) = CByte(ex(j))
+            des(j) = ex(j)
         Next
 
         str = System.Text.Encoding.ASCII.GetString(des)
@@ -435,15 +435,15 @@ Module mdlComm
         i = 0
         Do
             k = CByte(srcB(i) And &HF0)
-            If CByte(k) = CByte(&HF0) Then Exit Do
-            k = CByte(k >> 4)
-            ex(CInt(i * 2)) = ChgTelMark(k)
-            endflg = CInt(i * 2)
+            If k = &HF0 Then Exit Do
+            k = k >> 4
+            ex(i * 2) = ChgTelMark(k)
+            endflg = i * 2
             '下位4ビットチェック&F
             k = CByte(srcB(i) And &HF)
-            If CByte(k) = CByte(&HF) Then Exit Do
-            ex(CInt(i * 2 + 1)) = ChgTelMark(k)
-            endflg = CInt(i * 2 + 1)
+            If k = &HF Then Exit Do
+            ex(i * 2 + 1) = ChgTelMark(k)
+            endflg = i * 2 + 1
             i += 1
         Loop Until (i > 11)
 
@@ -454,7 +454,7 @@ Module mdlComm
 
         ReDim des(endflg)
         For j = 0 To endflg
-            des(j) = CByte(ex(j))
+            des(j) = ex(j)
         Next
 
         str = System.Text.Encoding.ASCII.GetString(des)
@@ -555,13 +555,13 @@ Module mdlComm
         mask = &H1
         ' Bit n-1 of [2] maps to unit n; the stored value is 1 or 0.
         For i = 1 To 8
-            bytTemp = CByte(tmpEEPRD(2) And mask)
+            bytTemp = tmpEEPRD(2) And mask
             If bytTemp = mask Then mdlWL100FileIO.udtWL21A20NowCfg.intSettenType(i) = 1 Else mdlWL100FileIO.udtWL21A20NowCfg.intSettenType(i) = 0
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next i
 
         ' [3]SMS定期通報時刻
-        mdlWL100FileIO.udtWL21A20NowCfg.intSMSTeikiJikan = CInt(tmpEEPRD(3))
+        mdlWL100FileIO.udtWL21A20NowCfg.intSMSTeikiJikan = tmpEEPRD(3)
 
         '====================================================================================
         '[4-19]　各信号の通報時間　(2bytes×8CH) 各２byteBIN
@@ -570,7 +570,7 @@ Module mdlComm
         '           [12:13] [14:15] [16:17] [18:19]
         '====================================================================================
         For i = 0 To 15
-            lngWakuNum = CInt(tmpEEPRD(4 + i) * 256)
+            lngWakuNum = tmpEEPRD(4 + i) * 256
             ' The loop variable is advanced here as well as by Next, so each pass reads one
             ' high/low pair and i starts at 0, 2, ..., 14. Changing the For bounds or removing
             ' this line breaks the pairing.
@@ -578,7 +578,7 @@ Module mdlComm
             ' The pair is read high byte first and the result multiplied by 10. Example: bytes
             ' &H01,&H2C give 300, kept as 3000. After the extra step i is odd (1..15), so (i+1)\2
             ' below gives channel 1..8.
-            lngWakuNum = (lngWakuNum + CInt(tmpEEPRD(4 + i))) * 10
+            lngWakuNum = (lngWakuNum + tmpEEPRD(4 + i)) * 10
             ' Values outside G_MIN_NUD..G_MAX_NUD are dropped without an error, keeping what
             ' lngChatTime already held. An erased pair &HFF,&HFF gives 655350 and is dropped this
             ' way.
@@ -589,8 +589,8 @@ Module mdlComm
 
         '[20:21]　停電復旧　　　2BYTE
         ' 　　	秒数×１０表記
-        lngWakuNum = CInt(tmpEEPRD(20) * 256)
-        lngWakuNum = (lngWakuNum + CInt(tmpEEPRD(21))) * 10
+        lngWakuNum = tmpEEPRD(20) * 256
+        lngWakuNum = (lngWakuNum + tmpEEPRD(21)) * 10
         ' The upper limit here is G_MAX_NUD_TEIFUKU, half the limit for the channel times.
         If lngWakuNum <= G_MAX_NUD_TEIFUKU And lngWakuNum >= G_MIN_NUD Then
             udtWL21A20NowCfg.lngPowerCutTime = lngWakuNum
@@ -603,128 +603,128 @@ Module mdlComm
         ' Only bits 0-5 (channels 1-6) are read and bits 6 and 7 are ignored. The write side
         ' leaves them 0.
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(22) And mask)
+            bytTemp = tmpEEPRD(22) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN1(i) = True Else udtWL21A20NowCfg.blnIN1(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(23) And mask)
+            bytTemp = tmpEEPRD(23) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN2(i) = True Else udtWL21A20NowCfg.blnIN2(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(24) And mask)
+            bytTemp = tmpEEPRD(24) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN3(i) = True Else udtWL21A20NowCfg.blnIN3(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(25) And mask)
+            bytTemp = tmpEEPRD(25) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN4(i) = True Else udtWL21A20NowCfg.blnIN4(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(26) And mask)
+            bytTemp = tmpEEPRD(26) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN5(i) = True Else udtWL21A20NowCfg.blnIN5(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(27) And mask)
+            bytTemp = tmpEEPRD(27) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN6(i) = True Else udtWL21A20NowCfg.blnIN6(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(28) And mask)
+            bytTemp = tmpEEPRD(28) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN7(i) = True Else udtWL21A20NowCfg.blnIN7(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(29) And mask)
+            bytTemp = tmpEEPRD(29) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnIN8(i) = True Else udtWL21A20NowCfg.blnIN8(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         '[30]全解除
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(30) And mask)
+            bytTemp = tmpEEPRD(30) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnZenkaijo(i) = True Else udtWL21A20NowCfg.blnZenkaijo(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         '[31]復旧
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(31) And mask)
+            bytTemp = tmpEEPRD(31) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnTeihuku(i) = True Else udtWL21A20NowCfg.blnTeihuku(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         '[32:39]	検出CHSMS1～CHSMS8
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(32) And mask)
+            bytTemp = tmpEEPRD(32) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS1(i) = True Else udtWL21A20NowCfg.blnINSMS1(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(33) And mask)
+            bytTemp = tmpEEPRD(33) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS2(i) = True Else udtWL21A20NowCfg.blnINSMS2(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(34) And mask)
+            bytTemp = tmpEEPRD(34) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS3(i) = True Else udtWL21A20NowCfg.blnINSMS3(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(35) And mask)
+            bytTemp = tmpEEPRD(35) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS4(i) = True Else udtWL21A20NowCfg.blnINSMS4(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(36) And mask)
+            bytTemp = tmpEEPRD(36) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS5(i) = True Else udtWL21A20NowCfg.blnINSMS5(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(37) And mask)
+            bytTemp = tmpEEPRD(37) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS6(i) = True Else udtWL21A20NowCfg.blnINSMS6(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(38) And mask)
+            bytTemp = tmpEEPRD(38) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS7(i) = True Else udtWL21A20NowCfg.blnINSMS7(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(39) And mask)
+            bytTemp = tmpEEPRD(39) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnINSMS8(i) = True Else udtWL21A20NowCfg.blnINSMS8(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         '[40] 復旧SMS CH1～CH6
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(40) And mask)
+            bytTemp = tmpEEPRD(40) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnTeihukuSMS(i) = True Else udtWL21A20NowCfg.blnTeihukuSMS(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
         '[41] 定期SMS
         mask = 1
         For i = 1 To 6
-            bytTemp = CByte(tmpEEPRD(41) And mask)
+            bytTemp = tmpEEPRD(41) And mask
             If bytTemp = mask Then udtWL21A20NowCfg.blnTeikiSMS(i) = True Else udtWL21A20NowCfg.blnTeikiSMS(i) = False
-            mask = CByte(mask << 1)
+            mask = mask << 1
         Next
 
         '====================================================================================
@@ -830,22 +830,22 @@ Module mdlComm
         ' &HFF, which BToTel reads as the end. Example: "123" gives &H12, &H3F, then ten &HFF.
         For i = 0 To 11
             '上位
-            If CInt(i * 2) <= UBound(ms) Then
+            If i * 2 <= UBound(ms) Then
                 b = CByte(ms(i * 2) And &HF)
-                b = CByte(b << 4)
+                b = b << 4
             Else
                 tmpB(i) = &HFF
                 Continue For
             End If
             '下位、なければF
 
-            If CInt(i * 2 + 1) <= UBound(ms) Then
+            If i * 2 + 1 <= UBound(ms) Then
                 c = CByte(ms(i * 2 + 1) And &HF)
             Else
                 c = &HF
             End If
 
-            b = CByte(b Or c)
+            b = b Or c
             tmpB(i) = b
         Next
 
@@ -871,22 +871,22 @@ Module mdlComm
 
         For i = 0 To 3
             '上位
-            If CInt(i * 2) <= UBound(ms) Then
+            If i * 2 <= UBound(ms) Then
                 b = CByte(ms(i * 2) And &HF)
-                b = CByte(b << 4)
+                b = b << 4
             Else
                 tmpB(i) = &HFF
                 Continue For
             End If
             '下位、なければF
 
-            If CInt(i * 2 + 1) <= UBound(ms) Then
+            If i * 2 + 1 <= UBound(ms) Then
                 c = CByte(ms(i * 2 + 1) And &HF)
             Else
                 c = &HF
             End If
 
-            b = CByte(b Or c)
+            b = b Or c
             tmpB(i) = b
         Next
 
@@ -915,20 +915,20 @@ Module mdlComm
 
         For i = 0 To 9
             '上位
-            If CInt(i * 2) <= UBound(ms) Then
+            If i * 2 <= UBound(ms) Then
                 b = CByte(ms(i * 2) And &HF)
-                b = CByte(b << 4)
+                b = b << 4
             Else
                 tmpB(i) = &HFF
                 Continue For
             End If
             '下位、なければF
-            If CInt(i * 2 + 1) <= UBound(ms) Then
+            If i * 2 + 1 <= UBound(ms) Then
                 c = CByte(ms(i * 2 + 1) And &HF)
             Else
                 c = &HF
             End If
-            b = CByte(b Or c)
+            b = b Or c
             tmpB(i) = b
         Next
 
@@ -957,22 +957,22 @@ Module mdlComm
 
         For i = 0 To 11
             '上位
-            If CInt(i * 2) <= UBound(ms) Then
+            If i * 2 <= UBound(ms) Then
                 b = CByte(ms(i * 2) And &HF)
-                b = CByte(b << 4)
+                b = b << 4
             Else
                 tmpB(i) = &HFF
                 Continue For
             End If
             '下位、なければF
 
-            If CInt(i * 2 + 1) <= UBound(ms) Then
+            If i * 2 + 1 <= UBound(ms) Then
                 c = CByte(ms(i * 2 + 1) And &HF)
             Else
                 c = &HF
             End If
 
-            b = CByte(b Or c)
+            b = b Or c
             tmpB(i) = b
         Next
 
@@ -1010,7 +1010,7 @@ Module mdlComm
         tmpEEPWD(0) = CByte(G_EEP_MAX_NUM)
         ' Bits 0, 1, 2, 4 and 7 have the same meaning as in read byte [0]. Bits 3, 5 and 6 are
         ' computed only on the write side.
-        Dim tmpByte As Byte = CByte(0)
+        Dim tmpByte As Byte = 0
         If udtWL21A20NowCfg.intDialType = mdlWL100FileIO.SETTING_TYPE.akrd51 Then
             tmpByte = CByte(tmpByte Or 1)
         ElseIf udtWL21A20NowCfg.intDialType = mdlWL100FileIO.SETTING_TYPE.akrd55 Then
@@ -1110,8 +1110,8 @@ Module mdlComm
             ' Reading stores 1 for a set bit, and writing sets the bit only for
             ' SETTING_TYPE.HUHUKU_ANALOG. A value read back therefore survives a write only when
             ' that member equals 1.
-            If udtWL21A20NowCfg.intSettenType(i) = mdlWL100FileIO.SETTING_TYPE.HUHUKU_ANALOG Then tmpEEPWD(3) = CByte(tmpEEPWD(3) Or tmpByte)
-            tmpByte = CByte(tmpByte << 1)
+            If udtWL21A20NowCfg.intSettenType(i) = mdlWL100FileIO.SETTING_TYPE.HUHUKU_ANALOG Then tmpEEPWD(3) = tmpEEPWD(3) Or tmpByte
+            tmpByte = tmpByte << 1
         Next
 
         '[4]SMS定期通報時刻
@@ -1142,143 +1142,143 @@ Module mdlComm
         mask = 1
         tmpEEPWD(23) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN1(i) = True Then tmpEEPWD(23) = CByte(tmpEEPWD(23) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN1(i) = True Then tmpEEPWD(23) = tmpEEPWD(23) Or mask
+            mask = mask << 1
         Next
         '[24]  検出CH IN2
         mask = 1
         tmpEEPWD(24) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN2(i) = True Then tmpEEPWD(24) = CByte(tmpEEPWD(24) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN2(i) = True Then tmpEEPWD(24) = tmpEEPWD(24) Or mask
+            mask = mask << 1
         Next
 
         '[25]  検出CH IN3
         mask = 1
         tmpEEPWD(25) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN3(i) = True Then tmpEEPWD(25) = CByte(tmpEEPWD(25) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN3(i) = True Then tmpEEPWD(25) = tmpEEPWD(25) Or mask
+            mask = mask << 1
         Next
 
         '[26]  検出CH IN4
         mask = 1
         tmpEEPWD(26) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN4(i) = True Then tmpEEPWD(26) = CByte(tmpEEPWD(26) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN4(i) = True Then tmpEEPWD(26) = tmpEEPWD(26) Or mask
+            mask = mask << 1
         Next
 
         '[27]  検出CH IN5
         mask = 1
         tmpEEPWD(27) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN5(i) = True Then tmpEEPWD(27) = CByte(tmpEEPWD(27) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN5(i) = True Then tmpEEPWD(27) = tmpEEPWD(27) Or mask
+            mask = mask << 1
         Next
 
         '[28]  検出CH IN6
         mask = 1
         tmpEEPWD(28) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN6(i) = True Then tmpEEPWD(28) = CByte(tmpEEPWD(28) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN6(i) = True Then tmpEEPWD(28) = tmpEEPWD(28) Or mask
+            mask = mask << 1
         Next
 
         '[29]  検出CH IN7
         mask = 1
         tmpEEPWD(29) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN7(i) = True Then tmpEEPWD(29) = CByte(tmpEEPWD(29) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN7(i) = True Then tmpEEPWD(29) = tmpEEPWD(29) Or mask
+            mask = mask << 1
         Next
 
         '[30]  検出CH IN8
         mask = 1
         tmpEEPWD(30) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnIN8(i) = True Then tmpEEPWD(30) = CByte(tmpEEPWD(30) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnIN8(i) = True Then tmpEEPWD(30) = tmpEEPWD(30) Or mask
+            mask = mask << 1
         Next
 
         '[31]  全解除
         mask = 1
         tmpEEPWD(31) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnZenkaijo(i) = True Then tmpEEPWD(31) = CByte(tmpEEPWD(31) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnZenkaijo(i) = True Then tmpEEPWD(31) = tmpEEPWD(31) Or mask
+            mask = mask << 1
         Next
 
         '[32]  復旧
         mask = 1
         tmpEEPWD(32) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnTeihuku(i) = True Then tmpEEPWD(32) = CByte(tmpEEPWD(32) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnTeihuku(i) = True Then tmpEEPWD(32) = tmpEEPWD(32) Or mask
+            mask = mask << 1
         Next
 
         '[33]  検出CHSMS1
         mask = 1
         tmpEEPWD(33) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS1(i) = True Then tmpEEPWD(33) = CByte(tmpEEPWD(33) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS1(i) = True Then tmpEEPWD(33) = tmpEEPWD(33) Or mask
+            mask = mask << 1
         Next
 
         '[34]  検出CHSMS2
         mask = 1
         tmpEEPWD(34) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS2(i) = True Then tmpEEPWD(34) = CByte(tmpEEPWD(34) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS2(i) = True Then tmpEEPWD(34) = tmpEEPWD(34) Or mask
+            mask = mask << 1
         Next
 
         '[35]  検出CHSMS3
         mask = 1
         tmpEEPWD(35) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS3(i) = True Then tmpEEPWD(35) = CByte(tmpEEPWD(35) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS3(i) = True Then tmpEEPWD(35) = tmpEEPWD(35) Or mask
+            mask = mask << 1
         Next
 
         '[36]  検出CHSMS4
         mask = 1
         tmpEEPWD(36) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS4(i) = True Then tmpEEPWD(36) = CByte(tmpEEPWD(36) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS4(i) = True Then tmpEEPWD(36) = tmpEEPWD(36) Or mask
+            mask = mask << 1
         Next
 
         '[37]  検出CHSMS5
         mask = 1
         tmpEEPWD(37) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS5(i) = True Then tmpEEPWD(37) = CByte(tmpEEPWD(37) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS5(i) = True Then tmpEEPWD(37) = tmpEEPWD(37) Or mask
+            mask = mask << 1
         Next
 
         '[38]  検出CHSMS6
         mask = 1
         tmpEEPWD(38) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS6(i) = True Then tmpEEPWD(38) = CByte(tmpEEPWD(38) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS6(i) = True Then tmpEEPWD(38) = tmpEEPWD(38) Or mask
+            mask = mask << 1
         Next
 
         '[39]  検出CHSMS7
         mask = 1
         tmpEEPWD(39) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS7(i) = True Then tmpEEPWD(39) = CByte(tmpEEPWD(39) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS7(i) = True Then tmpEEPWD(39) = tmpEEPWD(39) Or mask
+            mask = mask << 1
         Next
 
         '[40]  検出CHSMS8
         mask = 1
         tmpEEPWD(40) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnINSMS8(i) = True Then tmpEEPWD(40) = CByte(tmpEEPWD(40) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnINSMS8(i) = True Then tmpEEPWD(40) = tmpEEPWD(40) Or mask
+            mask = mask << 1
         Next
 
         '[41]	復旧SMS
@@ -1286,8 +1286,8 @@ Module mdlComm
         mask = 1
         tmpEEPWD(41) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnTeihukuSMS(i) = True Then tmpEEPWD(41) = CByte(tmpEEPWD(41) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnTeihukuSMS(i) = True Then tmpEEPWD(41) = tmpEEPWD(41) Or mask
+            mask = mask << 1
         Next
 
         ' [42]　定期SMS
@@ -1295,8 +1295,8 @@ Module mdlComm
         mask = 1
         tmpEEPWD(42) = 0
         For i = 1 To 6
-            If udtWL21A20NowCfg.blnTeikiSMS(i) = True Then tmpEEPWD(42) = CByte(tmpEEPWD(42) Or mask)
-            mask = CByte(mask << 1)
+            If udtWL21A20NowCfg.blnTeikiSMS(i) = True Then tmpEEPWD(42) = tmpEEPWD(42) Or mask
+            mask = mask << 1
         Next
 
         '====================================================================================

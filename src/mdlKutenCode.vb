@@ -4,7 +4,7 @@ Module mdlKutenCode
 
     Public Function ChgMojiToKuten(ByVal strData As String, ByRef strKuten As String) As Boolean
 
-        Dim m_sjis, m_eucjp As System.Text.Encoding
+        Dim m_sjis As System.Text.Encoding
         Dim bytHalf() As Byte
         Dim c1, c2 As Byte
         Dim a As String
@@ -40,7 +40,6 @@ Module mdlKutenCode
 
     Public Function ChgKutenToMoji(ByVal strKuten As String, ByRef strData As String) As Boolean
 
-        Dim m_sjis, m_eucjp As System.Text.Encoding
         Dim bytKuten() As Byte
         Dim code As String, i As Integer
         Dim c1, c2 As Byte

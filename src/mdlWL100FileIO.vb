@@ -457,22 +457,6 @@ Module mdlWL100FileIO
         Dim UpdateFlg As Boolean
         Dim T As Short
 
-        Dim tmp1 As Short
-        Dim tmp2 As Short
-        Dim tmp3 As Short
-        Dim tmp4 As Short
-        Dim tmp5 As Short
-        Dim tmp6 As Short
-        Dim tmp7 As Short
-        Dim tmp8 As Short
-        Dim tmp9 As Short
-        Dim tmp10 As Short
-        Dim tmp11 As Short
-        Dim tmp12 As Short
-        Dim tmp13 As Short
-        Dim tmp14 As Short
-        Dim tmp15 As Short
-
         ' Only the fields in this block depend on the edit type.
         If G_intEditWlType = WL21A20A Or G_intEditWlType = WL21A20D Then
             '全解除通報呼出チェック
@@ -493,8 +477,7 @@ Module mdlWL100FileIO
             End If
 
             '接点入力タイプ
-            tmp1 = UBound(udtWL21A20NowCfg.intSettenType)
-            For T = 1 To tmp1
+            For T = 1 To UBound(udtWL21A20NowCfg.intSettenType)
                 If udtWL21A20NowCfg.intSettenType(T) <> udtWL21A20OldCfg.intSettenType(T) Then
                     UpdateFlg = True
                     Exit For
@@ -502,8 +485,7 @@ Module mdlWL100FileIO
             Next T
 
             '電話番号チェック
-            tmp2 = UBound(udtWL21A20NowCfg.strTelNumb)
-            For T = 1 To tmp2
+            For T = 1 To UBound(udtWL21A20NowCfg.strTelNumb)
                 If udtWL21A20NowCfg.strTelNumb(T) <> udtWL21A20OldCfg.strTelNumb(T) Then
                     UpdateFlg = True
                     Exit For
@@ -511,8 +493,7 @@ Module mdlWL100FileIO
             Next T
 
             '電話番号(SMS)チェック
-            tmp3 = UBound(udtWL21A20NowCfg.strTelNumbSMS)
-            For T = 1 To tmp3
+            For T = 1 To UBound(udtWL21A20NowCfg.strTelNumbSMS)
                 If udtWL21A20NowCfg.strTelNumbSMS(T) <> udtWL21A20OldCfg.strTelNumbSMS(T) Then
                     UpdateFlg = True
                     Exit For
@@ -520,8 +501,7 @@ Module mdlWL100FileIO
             Next T
 
             '警報入力の遅延
-            tmp4 = UBound(udtWL21A20NowCfg.lngChatTime)
-            For T = 1 To tmp4
+            For T = 1 To UBound(udtWL21A20NowCfg.lngChatTime)
                 ' This loop has no Exit For, unlike the others, but the result is the same.
                 If udtWL21A20NowCfg.lngChatTime(T) <> udtWL21A20OldCfg.lngChatTime(T) Then UpdateFlg = True
             Next T
@@ -544,8 +524,7 @@ Module mdlWL100FileIO
             End If
 
             '接点メッセージ
-            tmp5 = UBound(udtWL21A20NowCfg.strSettenInputMsg)
-            For T = 1 To tmp5
+            For T = 1 To UBound(udtWL21A20NowCfg.strSettenInputMsg)
                 If udtWL21A20NowCfg.strSettenInputMsg(T) <> udtWL21A20OldCfg.strSettenInputMsg(T) Then
                     UpdateFlg = True
                 End If
@@ -557,78 +536,68 @@ Module mdlWL100FileIO
             End If
 
             '音声通報者１～８
-            tmp6 = UBound(udtWL21A20NowCfg.blnIN1)
-            For T = 1 To tmp6
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN1)
                 If udtWL21A20NowCfg.blnIN1(T) <> udtWL21A20OldCfg.blnIN1(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
 
-            tmp7 = UBound(udtWL21A20NowCfg.blnIN2)
-            For T = 1 To tmp7
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN2)
                 If udtWL21A20NowCfg.blnIN2(T) <> udtWL21A20OldCfg.blnIN2(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
 
-            tmp8 = UBound(udtWL21A20NowCfg.blnIN3)
-            For T = 1 To tmp8
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN3)
                 If udtWL21A20NowCfg.blnIN3(T) <> udtWL21A20OldCfg.blnIN3(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
 
-            tmp9 = UBound(udtWL21A20NowCfg.blnIN4)
-            For T = 1 To tmp9
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN4)
                 If udtWL21A20NowCfg.blnIN4(T) <> udtWL21A20OldCfg.blnIN4(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
 
-            tmp10 = UBound(udtWL21A20NowCfg.blnIN5)
-            For T = 1 To tmp10
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN5)
                 If udtWL21A20NowCfg.blnIN5(T) <> udtWL21A20OldCfg.blnIN5(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
 
-            tmp11 = UBound(udtWL21A20NowCfg.blnIN6)
-            For T = 1 To tmp11
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN6)
                 If udtWL21A20NowCfg.blnIN6(T) <> udtWL21A20OldCfg.blnIN6(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
 
-            tmp12 = UBound(udtWL21A20NowCfg.blnIN7)
-            For T = 1 To tmp12
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN7)
                 If udtWL21A20NowCfg.blnIN7(T) <> udtWL21A20OldCfg.blnIN7(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
 
-            tmp13 = UBound(udtWL21A20NowCfg.blnIN8)
-            For T = 1 To tmp13
+            For T = 1 To UBound(udtWL21A20NowCfg.blnIN8)
                 If udtWL21A20NowCfg.blnIN8(T) <> udtWL21A20OldCfg.blnIN8(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
-            tmp14 = UBound(udtWL21A20NowCfg.blnZenkaijo)
-            For T = 1 To tmp14
+            For T = 1 To UBound(udtWL21A20NowCfg.blnZenkaijo)
                 If udtWL21A20NowCfg.blnZenkaijo(T) <> udtWL21A20OldCfg.blnZenkaijo(T) Then
                     UpdateFlg = True
                     Exit For
                 End If
             Next T
-            tmp15 = UBound(udtWL21A20NowCfg.blnTeihuku)
-            For T = 1 To tmp15
+            For T = 1 To UBound(udtWL21A20NowCfg.blnTeihuku)
                 If udtWL21A20NowCfg.blnTeihuku(T) <> udtWL21A20OldCfg.blnTeihuku(T) Then
                     UpdateFlg = True
                     Exit For
@@ -695,8 +664,7 @@ Module mdlWL100FileIO
         End If
 
         '入力1のSMS通報先
-        tmp1 = UBound(udtWL21A20NowCfg.blnINSMS1)
-        For T = 1 To tmp1
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS1)
             If udtWL21A20NowCfg.blnINSMS1(T) <> udtWL21A20OldCfg.blnINSMS1(T) Then
                 UpdateFlg = True
                 Exit For
@@ -704,8 +672,7 @@ Module mdlWL100FileIO
         Next T
 
         '入力2のSMS通報先
-        tmp2 = UBound(udtWL21A20NowCfg.blnINSMS2)
-        For T = 1 To tmp2
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS2)
             If udtWL21A20NowCfg.blnINSMS2(T) <> udtWL21A20OldCfg.blnINSMS2(T) Then
                 UpdateFlg = True
                 Exit For
@@ -713,8 +680,7 @@ Module mdlWL100FileIO
         Next T
 
         '入力3のSMS通報先
-        tmp3 = UBound(udtWL21A20NowCfg.blnINSMS3)
-        For T = 1 To tmp3
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS3)
             If udtWL21A20NowCfg.blnINSMS3(T) <> udtWL21A20OldCfg.blnINSMS3(T) Then
                 UpdateFlg = True
                 Exit For
@@ -722,8 +688,7 @@ Module mdlWL100FileIO
         Next T
 
         ' 入力4のSMS通報先
-        tmp4 = UBound(udtWL21A20NowCfg.blnINSMS4)
-        For T = 1 To tmp4
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS4)
             If udtWL21A20NowCfg.blnINSMS4(T) <> udtWL21A20OldCfg.blnINSMS4(T) Then
                 UpdateFlg = True
                 Exit For
@@ -731,8 +696,7 @@ Module mdlWL100FileIO
         Next T
 
         '入力5のSMS通報先
-        tmp5 = UBound(udtWL21A20NowCfg.blnINSMS5)
-        For T = 1 To tmp5
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS5)
             If udtWL21A20NowCfg.blnINSMS5(T) <> udtWL21A20OldCfg.blnINSMS5(T) Then
                 UpdateFlg = True
                 Exit For
@@ -740,8 +704,7 @@ Module mdlWL100FileIO
         Next T
 
         '入力6のSMS通報先
-        tmp6 = UBound(udtWL21A20NowCfg.blnINSMS6)
-        For T = 1 To tmp6
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS6)
             If udtWL21A20NowCfg.blnINSMS6(T) <> udtWL21A20OldCfg.blnINSMS6(T) Then
                 UpdateFlg = True
                 Exit For
@@ -749,8 +712,7 @@ Module mdlWL100FileIO
         Next T
 
         '入力7のSMS通報先
-        tmp7 = UBound(udtWL21A20NowCfg.blnINSMS7)
-        For T = 1 To tmp7
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS7)
             If udtWL21A20NowCfg.blnINSMS7(T) <> udtWL21A20OldCfg.blnINSMS7(T) Then
                 UpdateFlg = True
                 Exit For
@@ -758,8 +720,7 @@ Module mdlWL100FileIO
         Next T
 
         '入力8のSMS通報先
-        tmp8 = UBound(udtWL21A20NowCfg.blnINSMS8)
-        For T = 1 To tmp8
+        For T = 1 To UBound(udtWL21A20NowCfg.blnINSMS8)
             If udtWL21A20NowCfg.blnINSMS8(T) <> udtWL21A20OldCfg.blnINSMS8(T) Then
                 UpdateFlg = True
                 Exit For
@@ -767,8 +728,7 @@ Module mdlWL100FileIO
         Next T
 
         'SMS定期通報通報先
-        tmp9 = UBound(udtWL21A20NowCfg.blnTeikiSMS)
-        For T = 1 To tmp9
+        For T = 1 To UBound(udtWL21A20NowCfg.blnTeikiSMS)
             If udtWL21A20NowCfg.blnTeikiSMS(T) <> udtWL21A20OldCfg.blnTeikiSMS(T) Then
                 UpdateFlg = True
                 Exit For
@@ -776,8 +736,7 @@ Module mdlWL100FileIO
         Next T
 
         '停電復電SMS定期通報通報先
-        tmp10 = UBound(udtWL21A20NowCfg.blnTeihukuSMS)
-        For T = 1 To tmp10
+        For T = 1 To UBound(udtWL21A20NowCfg.blnTeihukuSMS)
             If udtWL21A20NowCfg.blnTeihukuSMS(T) <> udtWL21A20OldCfg.blnTeihukuSMS(T) Then
                 UpdateFlg = True
                 Exit For
