@@ -562,7 +562,6 @@ Partial Friend Class frmWL21A20
             Next
 
             '設置地名の文字数
-            Dim M_Syozaiti As String = udtWL21A20NowCfg.strSyozaiti
 
             '現在のメッセージである場合
             If M_intNowMessage = 13 Then
@@ -579,7 +578,7 @@ Partial Friend Class frmWL21A20
             Dim intMessageLen_Syozaiti As Short
             ' The limit is 25: a 26-character location turns the count red. Only the color
             ' changes; the text is kept as entered.
-            intMessageLen_Syozaiti = CountMojiSuu(M_Syozaiti)
+            intMessageLen_Syozaiti = CountMojiSuu(udtWL21A20NowCfg.strSyozaiti)
             '入力した文字数を表示
             lblNoSyozaiti.Text = intMessageLen_Syozaiti
 
@@ -593,7 +592,6 @@ Partial Friend Class frmWL21A20
             End If
 
             '警報発生時メッセージの文字数
-            Dim M_KeihouOnHd As String = udtWL21A20NowCfg.strKeihouOnHd
 
             '現在のメッセージである場合
             If M_intNowMessage = 14 Then
@@ -609,7 +607,7 @@ Partial Friend Class frmWL21A20
 
             Dim intMessageLen_Hassei As Short
             ' The limit is 8: "警報が発生しました" is 9 characters and turns red.
-            intMessageLen_Hassei = CountMojiSuu(M_KeihouOnHd)
+            intMessageLen_Hassei = CountMojiSuu(udtWL21A20NowCfg.strKeihouOnHd)
             '入力した文字数を表示
             lblNoHassei.Text = intMessageLen_Hassei
 
@@ -623,7 +621,6 @@ Partial Friend Class frmWL21A20
             End If
 
             '警報復帰時メッセージの文字数
-            Dim M_KeihouOff As String = udtWL21A20NowCfg.strKeihouOffHd
 
             '現在のメッセージである場合
             If M_intNowMessage = 15 Then
@@ -639,7 +636,7 @@ Partial Friend Class frmWL21A20
 
             Dim intMessageLen_Kaijo As Short
             ' The alarm-off header uses the same 8-character limit.
-            intMessageLen_Kaijo = CountMojiSuu(M_KeihouOff)
+            intMessageLen_Kaijo = CountMojiSuu(udtWL21A20NowCfg.strKeihouOffHd)
             '入力した文字数を表示
             lblNoKaijo.Text = intMessageLen_Kaijo
 
@@ -769,7 +766,7 @@ Partial Friend Class frmWL21A20
             GoTo DoFileOpen_EXT
         End If
 
-        '※设定ファイルを読み込んだ後にコントロールのＶａｌｕｅｍ・Ｔｅｘｔが変更された時にＥｖｅｎｔイベント（Ｃｈｅｃｋ  Ｃｈａｎｇｅ）により
+        '※設定ファイルを読み込んだ後にコントロールのＶａｌｕｅｍ・Ｔｅｘｔが変更された時にＥｖｅｎｔイベント（Ｃｈｅｃｋ  Ｃｈａｎｇｅ）により
         '　文書変更扱いとされ終了時に操作を確認する”再変更”になるのを防ぐためG_intEditWlTypeの値も変更しておく
 
         G_strEditFileName = sFile

@@ -8,12 +8,12 @@ Partial Class frmWL21A20
     ''' can run while controls are live without changing that state.
     ''' </summary>
     Private Sub ReadMojiLimit()
-        Dim objWklini As New Cls_Ini
+        Dim objWLIni As New Cls_Ini
         Dim blnIsUpdateControls As Boolean
 
-        objWklini.Path = GetCfgFileName()
-        objWklini.Read()
-        objWklini.Section = "文字数制限"
+        objWLIni.Path = GetCfgFileName()
+        objWLIni.Read()
+        objWLIni.Section = "文字数制限"
 
         blnIsUpdateControls = IsUpdateControls
         ' Kept False while the list is rebuilt, so handlers that check IsUpdateControls do not act

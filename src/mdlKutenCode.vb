@@ -4,7 +4,7 @@ Module mdlKutenCode
 
     Public Function ChgMojiToKuten(ByVal strData As String, ByRef strKuten As String) As Boolean
 
-        Dim m_sjis As System.Text.Encoding
+        Dim m_jis As System.Text.Encoding
         Dim bytHalf() As Byte
         Dim c1, c2 As Byte
         Dim a As String
@@ -14,11 +14,11 @@ Module mdlKutenCode
             Return False
         End If
 
-        m_sjis = System.Text.Encoding.GetEncoding("iso-2022-jp")
+        m_jis = System.Text.Encoding.GetEncoding("iso-2022-jp")
 
         For i As Integer = 1 To strData.Length
             a = Mid(strData, i, 1)
-            bytHalf = m_sjis.GetBytes(a)
+            bytHalf = m_jis.GetBytes(a)
             ' One JIS X 0208 character encodes as ESC $ B, two bytes, ESC ( B, which is eight
             ' bytes in all. ASCII, half-width kana or unmappable text fails here.
             If bytHalf.Length <> 8 Then Return False

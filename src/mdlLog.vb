@@ -26,10 +26,10 @@ Module mdlLog
         ' Indexes 1 to LOG_LIST_NUM are used and slot 0 stays empty.
         Dim E_strLogMsg(LOG_LIST_NUM) As String
 
-        Dim intLogCnt As Short
+        Dim intFileNo As Short
         Dim strLogFileName As String
 
-        Dim strLogMsgCnt As Long
+        Dim lngLogMsgCnt As Long
         Dim strFName As String
         Dim lngLogCnt As Long
 
@@ -41,11 +41,11 @@ Module mdlLog
         ' creates an empty log.
         If strFName <> "" And strFName <> "." And strFName <> ".." Then
 
-            intLogCnt = CShort(FreeFile())
+            intFileNo = CShort(FreeFile())
 
-            FileOpen(intLogCnt, strLogFileName, OpenMode.Input, OpenAccess.Default, OpenShare.LockRead)
+            FileOpen(intFileNo, strLogFileName, OpenMode.Input, OpenAccess.Default, OpenShare.LockRead)
 
-            Do Until EOF(intLogCnt)
+            Do Until EOF(intFileNo)
 
                 lngLogCnt = lngLogCnt + 1
 
@@ -53,42 +53,42 @@ Module mdlLog
                 If lngLogCnt > LOG_LIST_NUM Then
                     ' Past the limit every older line shifts down one slot, so the newest line
                     ' lands in slot LOG_LIST_NUM. Each extra line costs a full shift of the array.
-                    For strLogMsgCnt = 2 To LOG_LIST_NUM
-                        E_strLogMsg(strLogMsgCnt - 1) = E_strLogMsg(strLogMsgCnt)
+                    For lngLogMsgCnt = 2 To LOG_LIST_NUM
+                        E_strLogMsg(lngLogMsgCnt - 1) = E_strLogMsg(lngLogMsgCnt)
                     Next
                     lngLogCnt = LOG_LIST_NUM
                 End If
 
-                E_strLogMsg(lngLogCnt) = LineInput(intLogCnt)
+                E_strLogMsg(lngLogCnt) = LineInput(intFileNo)
 
             Loop
 
             '入力ファイルクローズ
-            FileClose(intLogCnt)
+            FileClose(intFileNo)
 
             '入力ファイル削除
             Kill(strLogFileName)
         End If
 
         ' The file was deleted above, so the append open starts from an empty file.
-        intLogCnt = CShort(FreeFile())
+        intFileNo = CShort(FreeFile())
 
         '追加モードでオープン
-        FileOpen(intLogCnt, strLogFileName, OpenMode.Append, OpenAccess.Default, OpenShare.LockWrite)
+        FileOpen(intFileNo, strLogFileName, OpenMode.Append, OpenAccess.Default, OpenShare.LockWrite)
 
-        For strLogMsgCnt = 1 To lngLogCnt
+        For lngLogMsgCnt = 1 To lngLogCnt
 
-            G_intLogMsgCnt = CInt(strLogMsgCnt)
+            G_intLogMsgCnt = CInt(lngLogMsgCnt)
 
             ' G_strLogMsg grows by one slot per line, and index 0 is never filled.
             ReDim Preserve G_strLogMsg(G_intLogMsgCnt)
-            G_strLogMsg(G_intLogMsgCnt) = E_strLogMsg(strLogMsgCnt)
-            PrintLine(intLogCnt, E_strLogMsg(strLogMsgCnt))
+            G_strLogMsg(G_intLogMsgCnt) = E_strLogMsg(lngLogMsgCnt)
+            PrintLine(intFileNo, E_strLogMsg(lngLogMsgCnt))
 
         Next
 
         'ファイルクローズ
-        FileClose(intLogCnt)
+        FileClose(intFileNo)
 
 Exit_Renamed:
         Exit Sub
@@ -155,12 +155,12 @@ Err_Renamed:
         '　備考      　:
         ' =========================================================================
         On Error GoTo Err_Renamed
-        Dim intLogCnt As Short
+        Dim intFileNo As Short
         Dim strLogFileName As String
         Dim strMsg As String
 
         '空きチャネル番号を取得
-        intLogCnt = CShort(FreeFile())
+        intFileNo = CShort(FreeFile())
 
         strLogFileName = My.Application.Info.DirectoryPath & "\" & SYSTEM_LOG_FILE
 
@@ -169,12 +169,12 @@ Err_Renamed:
         strMsg = Format(Today, "yyyy/MM/dd") & " " & Format(TimeOfDay, "HH:mm:ss") & " " & iStr
 
         '追加モードでオープン
-        FileOpen(intLogCnt, strLogFileName, OpenMode.Append, OpenAccess.Default, OpenShare.LockWrite)
+        FileOpen(intFileNo, strLogFileName, OpenMode.Append, OpenAccess.Default, OpenShare.LockWrite)
 
-        PrintLine(intLogCnt, strMsg)
+        PrintLine(intFileNo, strMsg)
 
         'ファイルクローズ
-        FileClose(intLogCnt)
+        FileClose(intFileNo)
 
         ClearSysLogFile()
 

@@ -115,16 +115,16 @@ L1:
 		len_Renamed = Len(strPreMsg)
 		
 		Dim strTemp As String
-		Dim strAt As Short
+		Dim idx As Short
 		Dim strConvTemp As String
 		strAddMsg = ""
 		For i = 1 To len_Renamed
 			
 			' 最初に正規の文字変換を試みる。
 			strTemp = Mid(strPreMsg, i, 1)
-			strAt = G_slstFreeMes.IndexOf(strTemp)
-			If strAt >= 0 Then
-				strConvTemp = G_slstFreeMes.GetObject_Renamed(strAt)
+			idx = G_slstFreeMes.IndexOf(strTemp)
+			If idx >= 0 Then
+				strConvTemp = G_slstFreeMes.GetObject_Renamed(idx)
 				StrConvQcast = StrConvQcast & G_slstFreeDisp.GetObject_Renamed(G_slstFreeDisp.IndexOf(strConvTemp))
 				strTransCode = strTransCode & strConvTemp
 				strTemp = ""
