@@ -101,7 +101,7 @@ Friend Class FrmSendData21
         Dim logText As String = ""
         'ファイル書き込み　開始*************************************************************************
         'logTextを取得
-        tmpFile = My.Application.Info.DirectoryPath.ToString & "\21A20LOG.txt"
+        tmpFile = My.Application.Info.DirectoryPath.ToString & "\" & G_LOGTXTF_NAME
         ' Code page 932 is Shift_JIS, the same encoding used for COM.txt.
         Dim sjisEnc As Encoding = Encoding.GetEncoding(932)
         ' 21A20LOG.txt must already exist in the application folder. ReadAllText throws if it is
@@ -247,10 +247,10 @@ Friend Class FrmSendData21
 
         If File.Exists(My.Application.Info.DirectoryPath.ToString & "\COM.txt") Then
 
-            Dim uniEnc As System.Text.Encoding = _
+            Dim sjisEnc As System.Text.Encoding = _
                     System.Text.Encoding.GetEncoding("Shift_Jis")
 
-            Dim sr As New System.IO.StreamReader(My.Application.Info.DirectoryPath.ToString & "\COM.txt", uniEnc)
+            Dim sr As New System.IO.StreamReader(My.Application.Info.DirectoryPath.ToString & "\COM.txt", sjisEnc)
 
             ' The entire file content, including any line break, must equal a port name for it to
             ' be reselected below.
@@ -1760,11 +1760,11 @@ labErr:
 
             'ファイル書き込み　開始*************************************************************************
 
-            Dim uniEnc As System.Text.Encoding = _
+            Dim sjisEnc As System.Text.Encoding = _
                     System.Text.Encoding.GetEncoding("Shift_Jis")
             ' With append False, the file is overwritten and always holds only the last chosen
             ' name.
-            Dim sw As New System.IO.StreamWriter(My.Application.Info.DirectoryPath.ToString & "\COM.txt", False, uniEnc)
+            Dim sw As New System.IO.StreamWriter(My.Application.Info.DirectoryPath.ToString & "\COM.txt", False, sjisEnc)
 
 
             ' Write adds no newline. Load compares the whole file text with the port names, so a

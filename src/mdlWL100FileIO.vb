@@ -771,8 +771,6 @@ Module mdlWL100FileIO
         Dim strMsg As String
         Dim clsIni As New Cls_Ini
 
-        Dim ini_path As String
-
 
         ' Initialize must come before ResetWL21A20Cfg, since both the reset and the reads below
         ' size their loops with UBound.
@@ -795,8 +793,7 @@ Module mdlWL100FileIO
                 ' missing from the file keeps its reset value.
                 ResetWL21A20Cfg(udtWlCfg)
 
-                ini_path = strFileName
-                clsIni.Path = ini_path
+                clsIni.Path = strFileName
                 clsIni.Read()
                 clsIni.Section = GSTR_SECTION_NAME
 
@@ -1011,7 +1008,6 @@ Err_Handler:
         Dim udtFileStruct As SHFILEOPSTRUCT
         Dim clsIni As New Cls_Ini
         Dim ret As Integer
-        Dim ini_path As String
 
         strPath = Dir(strFileName)
         If strPath <> "" Then
@@ -1102,8 +1098,7 @@ Err_Handler:
 
             If G_intEditWlType = WL21A20A Or G_intEditWlType = WL21A20D Then
 
-                ini_path = strFileName
-                clsIni.Path = ini_path
+                clsIni.Path = strFileName
                 clsIni.Read()
                 clsIni.Section = GSTR_SECTION_NAME
 
