@@ -97,7 +97,6 @@ Friend Class FrmSendData21
     ''' </summary>
     Private Sub TransLogWrite()
         Dim tmpFile As String
-        Dim enc As Encoding
         Dim logText As String = ""
         'ファイル書き込み　開始*************************************************************************
         'logTextを取得
