@@ -103,6 +103,8 @@ ErrorHandler:
 
 		strBuff = My.Application.Info.DirectoryPath & "\" & TRANS_LOG_FILE
 		If FileExists(strBuff) Then
+			' FileExists hands strBuff ByRef to FindFirstFile, which may give it back cut short: set the whole path again.
+            strBuff = My.Application.Info.DirectoryPath & "\" & TRANS_LOG_FILE
 			Kill(strBuff)
 		End If
 

@@ -99,6 +99,16 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub ClearingTheTransferLogDeletesItsFile()
+        Dim strFile As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "転送LOG.TXT")
+        IO.File.WriteAllText(strFile, "old transfer log")
+        Using dbg As New FrmDontShow()
+            dbg.ClearComuniStatus()
+        End Using
+        Assert.False(IO.File.Exists(strFile))
+    End Sub
+
+    <Fact>
     Public Sub ALogOfMoreThan32767LinesIsKeptWhole()
         Dim strLog As String = GetSysLogFileName()
         IO.File.WriteAllLines(strLog, Enumerable.Repeat("old line", 32767))
